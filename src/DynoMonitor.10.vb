@@ -541,4 +541,14 @@ Partial Public Class DynoMonitor
         contcals.Hide()
     End Sub
 
+    ''' <summary>
+    ''' Shows the channel picker with every channel's name beside its button.
+    ''' </summary>
+    Private Sub DispSelAuf()
+        For i = 1 To nch
+            dislab(i).Text = Analab(i)
+        Next
+        dispsel.Show()
+    End Sub
+
 End Class

@@ -481,16 +481,6 @@ Partial Public Class DynoMonitor
 
     End Sub
 
-    Private Sub Gage1_Click(sender As Object, e As MouseEventArgs) Handles Gage1.Click
-    End Sub
-
-    Private Sub Gage2_Click(sender As Object, e As MouseEventArgs) Handles Gage2.Click
-    End Sub
-
-    Private Sub Gage3_Click(sender As Object, e As MouseEventArgs) Handles Gage3.Click
-
-    End Sub
-
     Private Sub Timer2_Tick(sender As Object, e As System.EventArgs) Handles Timer2.Tick
         timeout()
     End Sub

@@ -5,23 +5,23 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class DynoMonitor
     Inherits System.Windows.Forms.Form
 
-    Dim GearRatio As New GearRatio
-    Dim Ftune As New FTun
-    Public Cals As New Cals
-    Dim fcomp As New FComp
-    Dim dispsel As New Ldunno
-    Dim fgraf As New Fgraf
-    Dim GrafSet As New GrafSet
-    Dim contcals As New ContCals
-    Dim FOBD As New FOBD
+    Private WithEvents GearRatio As New GearRatio
+    Private WithEvents Ftune As New FTun
+    Public WithEvents Cals As New Cals
+    Private WithEvents fcomp As New FComp
+    Private WithEvents dispsel As New Ldunno
+    Private WithEvents fgraf As New Fgraf
+    Private WithEvents GrafSet As New GrafSet
+    Private WithEvents contcals As New ContCals
+    Private WithEvents FOBD As New FOBD
 
-    Dim Timer1 As New Timer
-    Dim Timer2 As New Timer
-    Dim COMport As New IO.Ports.SerialPort
-    Dim EMISport As New IO.Ports.SerialPort
-    Dim FSport As New IO.Ports.SerialPort
-    Dim DAQport As New IO.Ports.SerialPort
-    Dim OBDport As New IO.Ports.SerialPort
+    Private WithEvents Timer1 As New Timer
+    Private WithEvents Timer2 As New Timer
+    Private WithEvents COMport As New IO.Ports.SerialPort
+    Private WithEvents EMISport As New IO.Ports.SerialPort
+    Private WithEvents FSport As New IO.Ports.SerialPort
+    Private WithEvents DAQport As New IO.Ports.SerialPort
+    Private WithEvents OBDport As New IO.Ports.SerialPort
 
     Dim rs As New Resizer 'form resize module
     Dim sw As System.Diagnostics.Stopwatch = Stopwatch.StartNew() 'used for timers

@@ -182,4 +182,263 @@ Partial Public Class FComp
 #End Region
 
 
+#Region " Runs, Plot and Cursor "
+
+    ''' <summary>
+    ''' Points and run number of each run slot; slot 1 takes its count from DynoMonitor.points.
+    ''' </summary>
+    Private runpts(5) As Integer
+    Private runnum(5) As String
+
+    ''' <summary>
+    ''' Reads the pull file named by calfile, as DynoMonitor writes it, into run slot n and plots it.
+    ''' </summary>
+    Public Sub LoadPulls(ByVal n As Integer)
+        Dim lines() As String = IO.File.ReadAllLines(calfile)
+        Dim row As Integer = 0
+        For Each ln As String In lines
+            If InStr(ln, "Run #:") Then runnum(n) = Trim(Split(Mid(ln, InStr(ln, "Run #:") + 6), ",")(0))
+            If Mid(Trim(ln), 1, 3) = "END" Then Exit For
+            Dim f() As String = Split(ln, ",")
+            If Mid(ln, 1, 5) = "Time," Then
+                For j = 1 To Math.Min(f.Length, 30)
+                    filab(n, j) = Trim(f(j - 1))
+                    Datmax(n, j) = 0 : datmin(n, j) = 1000000000 : indmax(n, j) = 1
+                Next
+                row = 0
+            ElseIf f.Length > 2 AndAlso IsNumeric(f(0)) AndAlso row < 3000 Then
+                row += 1
+                For j = 1 To Math.Min(f.Length, 30)
+                    If Trim(f(j - 1)) = "" Then Continue For
+                    FileDat(n, row, j) = Val(f(j - 1))
+                    If FileDat(n, row, j) > Datmax(n, j) Then Datmax(n, j) = FileDat(n, row, j) : indmax(n, j) = row
+                    If FileDat(n, row, j) < datmin(n, j) Then datmin(n, j) = FileDat(n, row, j)
+                Next
+            End If
+        Next
+        runpts(n) = row
+        Select Case n
+            Case 1
+                DynoMonitor.points = row
+                LData1.Text = calfile
+                Lrun1.Text = runnum(1)
+                on1 = True
+            Case 2
+                Lrun2.Text = runnum(2)
+        End Select
+        plot(n)
+    End Sub
+
+    ''' <summary>
+    ''' Running average over GraFilt points ending at row i; GraFilt 0 leaves the value as it is.
+    ''' </summary>
+    Private Function Filt(ByVal n As Integer, ByVal i As Integer, ByVal c As Integer) As Double
+        Dim first As Integer = Math.Max(1, i - DynoMonitor.GraFilt + 1)
+        Dim sum As Double = 0
+        For k = first To i
+            sum += FileDat(n, k, c)
+        Next
+        Return sum / (i - first + 1)
+    End Function
+
+    ''' <summary>
+    ''' Draws run n with the columns chosen in ind: Y1 and Y2 on Chart1 (Y2 on the secondary axis),
+    ''' Y3 on Chart2 with the TARGET line, all three on Chart3 when AnaGrTop.
+    ''' </summary>
+    Public Sub plot(ByVal n As Integer)
+        Dim r As Integer = If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+        Dim cx As Integer = ind(r, 1), c1 As Integer = ind(r, 2), c2 As Integer = ind(r, 3), c3 As Integer = ind(r, 4)
+        Dim cnt As Integer = If(n = 1, DynoMonitor.points, runpts(n))
+        runpts(n) = cnt
+        Dim curves() As DataVisualization.Charting.Series = {Chart1.Series(2 * n - 2), Chart1.Series(2 * n - 1), Chart2.Series(n - 1),
+            Chart3.Series(3 * n - 3), Chart3.Series(3 * n - 2), Chart3.Series(3 * n - 1)}
+        For Each sr In curves
+            sr.Points.Clear()
+        Next
+        For i = 1 To cnt
+            Dim x As Double = FileDat(n, i, cx)
+            curves(0).Points.AddXY(x, Filt(n, i, c1)) : curves(3).Points.AddXY(x, Filt(n, i, c1))
+            curves(1).Points.AddXY(x, Filt(n, i, c2)) : curves(4).Points.AddXY(x, Filt(n, i, c2))
+            curves(2).Points.AddXY(x, Filt(n, i, c3)) : curves(5).Points.AddXY(x, Filt(n, i, c3))
+        Next
+
+        ' The X range follows the manual limits, or widens to hold every run plotted so far.
+        Dim lo As Double = datmin(n, cx), hi As Double = Datmax(n, cx)
+        If n > 1 AndAlso Chart1.ChartAreas(0).AxisX.Maximum > 1 Then
+            lo = Math.Min(lo, Chart1.ChartAreas(0).AxisX.Minimum) : hi = Math.Max(hi, Chart1.ChartAreas(0).AxisX.Maximum)
+        End If
+        If DynoMonitor.GManX Then lo = DynoMonitor.GRx1 : hi = DynoMonitor.GRx2
+        If cnt = 0 Or hi <= lo Then hi = lo + 1
+        For Each ca In {Chart1.ChartAreas(0), Chart2.ChartAreas(0), Chart3.ChartAreas(0)}
+            ca.AxisX.Minimum = lo : ca.AxisX.Maximum = hi
+            ca.AxisX.Interval = (hi - lo) / If(DynoMonitor.grafgrid, 20, 5)
+            ca.AxisY.Maximum = If(DynoMonitor.GManY, DynoMonitor.GRy2, Double.NaN)
+            ca.AxisY2.Maximum = If(DynoMonitor.GMan2Y, DynoMonitor.GR2Y2, Double.NaN)
+        Next
+        Chart2.ChartAreas(0).AxisY.Minimum = DynoMonitor.anamin(c3 - 1) : Chart2.ChartAreas(0).AxisY.Maximum = DynoMonitor.anamax(c3 - 1)
+        For Each sr In {Chart2.Series(4), Chart3.Series(12)}
+            sr.Points.Clear()
+            sr.Points.AddXY(lo, DynoMonitor.GrAnaTarg) : sr.Points.AddXY(hi, DynoMonitor.GrAnaTarg)
+        Next
+
+        Chart3.Visible = DynoMonitor.AnaGrTop
+        Chart1.Visible = Not DynoMonitor.AnaGrTop
+        Chart2.Visible = Not DynoMonitor.AnaGrTop
+
+        ' Axis names and the run's statistics: maximum of each curve and where it occurs.
+        Dim m1 As String = Datmax(n, c1).ToString("N1"), a1 As String = FileDat(n, indmax(n, c1), cx).ToString("N0")
+        Dim m2 As String = Datmax(n, c2).ToString("N1"), a2 As String = FileDat(n, indmax(n, c2), cx).ToString("N0")
+        Select Case n
+            Case 1
+                Lax1.Text = filab(1, cx) : LAX13.Text = filab(1, cx)
+                LaxY11.Text = filab(1, c1) : LAXY12.Text = filab(1, c1)
+                LaxY21.Text = filab(1, c2) : LAXY22.Text = filab(1, c2)
+                Lana1.Text = filab(1, c3)
+                LLM1.Text = filab(1, c1) : LM1.Text = m1 : LY1.Text = a1
+                LLM2.Text = filab(1, c2) : LM2.Text = m2 : LY2.Text = a2
+                LBigMax1.Text = "Run " & Lrun1.Text & "  Max " & filab(1, c2) & ": " & m2
+                LBigMax1.Visible = DynoMonitor.bigsum
+            Case 2
+                LAX2.Text = filab(2, cx) : LAX23.Text = filab(2, cx)
+                Lana2.Text = filab(2, c3)
+                LLM12.Text = filab(2, c1) : LM12.Text = m1 : LY12.Text = a1
+                LLM22.Text = filab(2, c2) : LM22.Text = m2 : LY22.Text = a2
+                LBigMax2.Text = "Run " & Lrun2.Text & "  Max " & filab(2, c2) & ": " & m2
+                LBigMax2.Visible = DynoMonitor.bigsum
+                Panel2.Show()
+            Case 3
+                llm123.Text = "Run " & runnum(3) & " " & filab(3, c2) : lm123.Text = m2 : ly123.Text = a2
+                Panel3.Show()
+            Case 4
+                llm223.Text = "Run " & runnum(4) & " " & filab(4, c2) : lm223.Text = m2 : ly223.Text = a2
+                Panel3.Show()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The cursor: a click sets xmark to its share of the X axis; Nothing keeps xmark. Each shown
+    ''' run's values at the cursor go into the cursor labels.
+    ''' </summary>
+    Public Sub Chrt1Stats(ByVal e As MouseEventArgs)
+        Dim ax = If(DynoMonitor.AnaGrTop, Chart3, Chart1).ChartAreas(0).AxisX
+        If e IsNot Nothing Then xmark = (ax.PixelPositionToValue(e.X) - ax.Minimum) / (ax.Maximum - ax.Minimum)
+        If xmark < 0 Then xmark = 0
+        If xmark > 1 Then xmark = 1
+        Dim xv As Double = ax.Minimum + xmark * (ax.Maximum - ax.Minimum)
+        For Each ca In {Chart1.ChartAreas(0), Chart2.ChartAreas(0), Chart3.ChartAreas(0)}
+            ca.CursorX.Position = xv
+        Next
+        Chart1.Invalidate() : Chart2.Invalidate() : Chart3.Invalidate()
+        LabX.Text = filab(1, ind(1, 1)) : LabY1.Text = filab(1, ind(1, 2))
+        Laby2.Text = filab(1, ind(1, 3)) : LaY3.Text = filab(1, ind(1, 4))
+        Dim outs(,) As Label = {{LX1, Ly11, Lz1, Lw1}, {LX2, Ly21, Lz2, Lw2}}
+        For n = 1 To 2
+            If n = 2 And (Not on2 Or runpts(2) = 0) Then Exit For
+            Dim r As Integer = If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+            Dim best As Integer = 1
+            For i = 1 To runpts(n)
+                If Math.Abs(FileDat(n, i, ind(r, 1)) - xv) < Math.Abs(FileDat(n, best, ind(r, 1)) - xv) Then best = i
+            Next
+            For c = 0 To 3
+                outs(n - 1, c).Text = Filt(n, best, ind(r, c + 1)).ToString("N1")
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Hides the graph and keeps its place and size for the calibration file and the next start.
+    ''' </summary>
+    Public Sub exitgraf()
+        DynoMonitor.GrafTop = Top
+        DynoMonitor.GrafLeft = Left
+        DynoMonitor.GrafWidth = Width
+        DynoMonitor.GrafHeight = Height
+        Hide()
+    End Sub
+
+    ''' <summary>
+    ''' DynoMonitor keeps one instance of this form, so closing only hides it.
+    ''' </summary>
+    Private Sub FComp_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = True
+        exitgraf()
+    End Sub
+
+    Private Sub ButGrafExit_Click(sender As Object, e As EventArgs) Handles ButGrafExit.Click
+        exitgraf()
+    End Sub
+
+    Private Sub Chart1_MouseDown(sender As Object, e As MouseEventArgs) Handles Chart1.MouseDown, Chart3.MouseDown
+        Chrt1Stats(e)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a pull file as ButG3 does; returns False when the dialog is cancelled.
+    ''' </summary>
+    Private Function PickPull() As Boolean
+        Using openDlg As New OpenFileDialog With {.FileName = calfile, .DefaultExt = "CSV", .Filter = "CSV|*.csv", .Title = "Pull Data File"}
+            If openDlg.ShowDialog() <> DialogResult.OK Then Return False
+            calfile = openDlg.FileName
+        End Using
+        Return True
+    End Function
+
+    Private Sub ButFile_Click(sender As Object, e As EventArgs) Handles ButFile.Click
+        If Not PickPull() Then Exit Sub
+        ButFile.Text = calfile
+        on2 = True
+        LoadPulls(2)
+    End Sub
+
+    Private Sub LData1_Click(sender As Object, e As EventArgs) Handles LData1.Click
+        If PickPull() Then LoadPulls(1)
+    End Sub
+
+    ''' <summary>
+    ''' The form as it shows on the screen, saved as a JPG where the dialog says; returns the file.
+    ''' </summary>
+    Private Function SaveJpg() As String
+        Dim bm As New Bitmap(Width, Height)
+        Using g As Graphics = Graphics.FromImage(bm)
+            g.CopyFromScreen(Bounds.Location.X, Bounds.Location.Y, 0, 0, bm.Size)
+        End Using
+        Using dlg As New SaveFileDialog With {.FileName = "DynoGraf.JPG", .DefaultExt = "JPG", .Filter = "JPG|*.jpg", .Title = "Save Graph Picture"}
+            If dlg.ShowDialog() <> DialogResult.OK Then Return ""
+            bm.Save(dlg.FileName, Imaging.ImageFormat.Jpeg)
+            Return dlg.FileName
+        End Using
+    End Function
+
+    Private Sub ButPrint_Click(sender As Object, e As EventArgs) Handles ButPrint.Click
+        SaveJpg()
+    End Sub
+
+    ''' <summary>
+    ''' The report: the JPG of the form and, beside it, a CSV that Excel opens with each shown run's
+    ''' statistics and its plotted columns.
+    ''' </summary>
+    Private Sub ButRep_Click(sender As Object, e As EventArgs) Handles ButRep.Click
+        Dim jpg As String = SaveJpg()
+        If jpg = "" Then Exit Sub
+        Using rep As New IO.StreamWriter(IO.Path.ChangeExtension(jpg, "CSV"))
+            rep.WriteLine(Tbtit.Text & "," & LID.Text & ",Picture: " & jpg)
+            For n = 1 To 4
+                If runpts(n) = 0 Then Continue For
+                Dim r As Integer = If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+                rep.WriteLine()
+                rep.WriteLine("Run " & If(n = 1, Lrun1.Text, runnum(n)) & ",Points," & runpts(n))
+                For c = 1 To 4
+                    Dim col As Integer = ind(r, c)
+                    rep.WriteLine("Max " & filab(n, col) & "," & Datmax(n, col) & ",at " & filab(n, ind(r, 1)) & "," & FileDat(n, indmax(n, col), ind(r, 1)))
+                Next
+                rep.WriteLine(filab(n, ind(r, 1)) & "," & filab(n, ind(r, 2)) & "," & filab(n, ind(r, 3)) & "," & filab(n, ind(r, 4)))
+                For i = 1 To runpts(n)
+                    rep.WriteLine(FileDat(n, i, ind(r, 1)) & "," & Filt(n, i, ind(r, 2)) & "," & Filt(n, i, ind(r, 3)) & "," & Filt(n, i, ind(r, 4)))
+                Next
+            Next
+        End Using
+    End Sub
+
+#End Region
+
 End Class

@@ -3,7 +3,7 @@ Option Explicit On
 
 
 Namespace My.Resources
-    
+
     '''<summary>
     '''  A strongly-typed resource class, for looking up localized strings, etc.
     '''</summary>
@@ -210,6 +210,65 @@ Namespace My.Resources
         Friend ReadOnly Property ZNB2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ZNB2", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property TELRATEC() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("TELRATEC", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property TORSABEX() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("TORSABEX", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SELROVIO() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SELROVIO", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Alrotec() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Alrotec", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SOLBENO() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SOLBENO", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PRIVIMEX() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PRIVIMEX", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
