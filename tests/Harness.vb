@@ -1,0 +1,144 @@
+Imports System.Reflection
+Imports System.Collections.ObjectModel
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' One program for the whole run, started as a user starts it: the stand-ins joined by socat to
+''' COM7 (controller) and COM8 (OBD) of a temporary folder, the DataReceived pump of the launcher,
+''' and the DynoMonitor default instance built from TestCal.CSV there on its own UI thread.
+''' </summary>
+Public Module Harness
+
+    Public Folder As String
+    Private form As Global.DynoMonitor.DynoMonitor
+    Private ReadOnly Gate As New Object
+    Private ReadOnly Links As New List(Of Process)
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Public Function Dyno() As Global.DynoMonitor.DynoMonitor
+        SyncLock Gate
+            If form Is Nothing Then Start()
+        End SyncLock
+        Return form
+    End Function
+
+    Public ReadOnly Property CalFile As String
+        Get
+            Return Path.Combine(Folder, "TestCal.CSV")
+        End Get
+    End Property
+
+    Private ReadOnly Here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
+
+    Private Sub Start()
+        Folder = Path.Combine(Path.GetTempPath(), "dynotest" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(Path.Combine(Folder, "C:/Dynolab"))
+        Control("throttle=0", "a1=2.0", "a4=5")
+        Dim cal As String = File.ReadAllText(Path.Combine(Here, "DynoShopCal.CSV"))
+        cal = cal.Replace("ComPort, 5", "ComPort, 7").Replace("OBDPort, 6", "OBDPort, 8").Replace("TagLine,For More", "TagLine,Test bench For More")
+        File.WriteAllText(CalFile, cal)
+        File.WriteAllText(Path.Combine(Folder, "TestLOG.CSV"), "previous log")
+        Environment.CurrentDirectory = Folder
+        Dim stub As String = Path.Combine(Here, "Controller.exe")
+        Link("COM7", stub & " " & Path.Combine(Folder, "control.txt"))
+        Link("COM8", stub & " obd " & Path.Combine(Folder, "control.txt"))
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Links.ForEach(Sub(p) p.Kill())
+        Launcher.Launcher.StartPump()
+        Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
+        Dim ui As New Thread(Sub()
+                                 Try
+                                     Dim app = Global.DynoMonitor.My.MyProject.Application
+                                     GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Flags).
+                                         SetValue(app, New ReadOnlyCollection(Of String)({CalFile}))
+                                     form = Global.DynoMonitor.My.MyProject.Forms.DynoMonitor
+                                     form.Show()
+                                 Catch ex As Exception
+                                     failure = ex
+                                 End Try
+                                 ready.Set()
+                                 If failure Is Nothing Then Application.Run()
+                             End Sub) With {.IsBackground = True}
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        ready.WaitOne()
+        If failure IsNot Nothing Then Throw failure
+    End Sub
+
+    Private Sub Link(port As String, program As String)
+        Dim p = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & port & " EXEC:""mono " & program & """") With {
+                              .WorkingDirectory = Folder, .UseShellExecute = False})
+        Links.Add(p)
+        Dim waited = Stopwatch.StartNew()
+        While Not File.Exists(Path.Combine(Folder, port)) AndAlso waited.ElapsedMilliseconds < 10000
+            Thread.Sleep(50)
+        End While
+    End Sub
+
+    ''' <summary>Writes the stand-ins' control file: throttle, analog volts, weather.</summary>
+    Public Sub Control(ParamArray settings As String())
+        File.WriteAllLines(Path.Combine(Folder, "control.txt"), settings)
+    End Sub
+
+    ''' <summary>The commands the controller stand-in received, one a line.</summary>
+    Public Function Commands(Optional log As String = "controller.log") As String()
+        Dim f = Path.Combine(Folder, log)
+        Return If(File.Exists(f), File.ReadAllLines(f), New String() {})
+    End Function
+
+    ''' <summary>Waits until the controller stand-in has received a command that matches.</summary>
+    Public Function Received(match As Func(Of String, Boolean), Optional after As Integer = 0, Optional seconds As Double = 10) As Boolean
+        Dim waited = Stopwatch.StartNew()
+        Do
+            If Commands().Skip(after).Any(match) Then Return True
+            Thread.Sleep(50)
+        Loop While waited.Elapsed.TotalSeconds < seconds
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' The lines of a file that the program holds open: Mono refuses a second handle in the same
+    ''' process, so another process reads it.
+    ''' </summary>
+    Public Function ReadShared(file As String) As String()
+        Using cat = Process.Start(New ProcessStartInfo("cat", """" & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return cat.StandardOutput.ReadToEnd().Split({vbCrLf, vbLf}, StringSplitOptions.None)
+        End Using
+    End Function
+
+    Public Function UI(Of T)(f As Func(Of T)) As T
+        Return DirectCast(Dyno().Invoke(f), T)
+    End Function
+
+    Public Sub UI(a As Action)
+        Dyno().Invoke(a)
+    End Sub
+
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 10) As Boolean
+        Dim waited = Stopwatch.StartNew()
+        Do
+            If UI(condition) Then Return True
+            Thread.Sleep(50)
+        Loop While waited.Elapsed.TotalSeconds < seconds
+        Return False
+    End Function
+
+    ''' <summary>A private field or WithEvents member of the main form.</summary>
+    Public Function Member(name As String) As Object
+        Dim f = GetType(Global.DynoMonitor.DynoMonitor).GetField(name, Flags)
+        If f IsNot Nothing Then Return f.GetValue(Dyno())
+        Return GetType(Global.DynoMonitor.DynoMonitor).GetProperty(name, Flags).GetValue(Dyno())
+    End Function
+
+    Public Sub SetMember(name As String, value As Object)
+        GetType(Global.DynoMonitor.DynoMonitor).GetField(name, Flags).SetValue(Dyno(), value)
+    End Sub
+
+    ''' <summary>Runs a private method of the main form on its UI thread.</summary>
+    Public Function CallOn(name As String, ParamArray args As Object()) As Object
+        Dim m = GetType(Global.DynoMonitor.DynoMonitor).GetMethod(name, Flags)
+        Return UI(Function() m.Invoke(Dyno(), args))
+    End Function
+
+End Module
