@@ -284,7 +284,7 @@ Partial Public Class DynoMonitor
         Thread.Sleep(20)
         End
     End Sub
-    Private Sub Closing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Closing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'Saves current configuration 
 
         e.Cancel = True

@@ -222,7 +222,7 @@ Partial Public Class DynoMonitor
         End Select
     End Sub
 
-    Private Sub inkey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub inkey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Keys are ignored while a numeric entry box has focus, so typing into those boxes does
         ' not also step the target.
         If TBTarg.Focused Or TBLoad1.Focused Or TBLoad2.Focused Or TBAcel.Focused Then
@@ -347,7 +347,7 @@ Partial Public Class DynoMonitor
         End If
     End Sub
 
-    Private Sub Form1_Resize_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Resize_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Gauge sizes are read before ResizeAllControls runs, so these hold the sizes from before
         ' the resize.
         XSG3 = Gage3.Width
