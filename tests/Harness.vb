@@ -34,7 +34,7 @@ Public Module Harness
     Private Sub Start()
         Folder = Path.Combine(Path.GetTempPath(), "dynotest" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(Path.Combine(Folder, "C:/Dynolab"))
-        Control("throttle=0", "a1=2.0", "a4=5")
+        Control()
         Dim cal As String = File.ReadAllText(Path.Combine(Here, "DynoShopCal.CSV"))
         cal = cal.Replace("ComPort, 5", "ComPort, 7").Replace("OBDPort, 6", "OBDPort, 8").Replace("TagLine,For More", "TagLine,Test bench For More")
         File.WriteAllText(CalFile, cal)
@@ -105,6 +105,43 @@ Public Module Harness
         Using cat = Process.Start(New ProcessStartInfo("cat", """" & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Return cat.StandardOutput.ReadToEnd().Split({vbCrLf, vbLf}, StringSplitOptions.None)
         End Using
+    End Function
+
+    ''' <summary>Runs an action on the UI thread without waiting, for one that opens a modal dialog.</summary>
+    Public Sub Later(a As Action)
+        Dyno().BeginInvoke(a)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal dialog (message box, input box, file dialog): types text into its entry
+    ''' when given, then presses the button so named, or its accept button. Returns what it said.
+    ''' </summary>
+    Public Function Answer(Optional text As String = Nothing, Optional button As String = Nothing) As String
+        Dim dialog As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                Return dialog IsNot Nothing
+                            End Function), "no dialog opened")
+        Return UI(Function()
+                      Dim all = Descendants(dialog).ToList()
+                      Dim said = String.Join(" ", all.OfType(Of Label).Select(Function(l) l.Text))
+                      If text IsNot Nothing Then
+                          Dim entry As Control = all.FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)))
+                          entry.Text = text
+                      End If
+                      Dim press = If(button Is Nothing, CType(dialog.AcceptButton, Button), all.OfType(Of Button).First(Function(b) b.Text = button))
+                      press.PerformClick()
+                      Return said
+                  End Function)
+    End Function
+
+    Private Iterator Function Descendants(c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grandchild In Descendants(child)
+                Yield grandchild
+            Next
+        Next
     End Function
 
     Public Function UI(Of T)(f As Func(Of T)) As T

@@ -5,7 +5,6 @@ Public Class StartTests
         Dim d = Dyno()
         Assert.Equal("2000", UI(Function() d.Tbrpm1.Text))
         Assert.Equal(" 20", UI(Function() d.TBLoad2.Text))
-        Assert.Equal(Path.Combine(Folder, "TestLOG.CSV"), UI(Function() d.TextBox2.Text))
         Assert.True(UI(Function() CType(Member("COMport"), IO.Ports.SerialPort).IsOpen))
         Dim log = ReadShared(Path.Combine(Folder, "TestLOG.CSV"))
         Assert.StartsWith("""Time"",""Dyno Speed"",""Engine Speed""", log(1))

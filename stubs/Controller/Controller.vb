@@ -21,7 +21,7 @@ Module Controller
     Private inputs As New Dictionary(Of String, Double)
 
     ' Roller model
-    Private Const Inertia As Double = 5.0     ' kg m^2 at the roller
+    Private Const Inertia As Double = 2.0     ' kg m^2 at the roller
     Private Const NmPerLoad As Double = 4.0   ' brake torque at full field per % load
     Private rpm, load, tare As Double
     Private mode As Char = "M"c
@@ -160,14 +160,14 @@ Module Controller
     ''' <summary>One tenth of a second of the roller: engine torque against brake and friction.</summary>
     Private Sub StepModel(dt As Double)
         Dim throttle As Double = Math.Max(0, Math.Min(100, Inp("throttle", 0)))
-        Dim engine As Double = throttle / 100 * 250 * Math.Max(0, 1 - rpm / 9000)
+        Dim engine As Double = throttle / 100 * 300 * Math.Max(0, 1 - rpm / 12000)
         Select Case mode
             Case "S"c
                 load = Math.Max(0, Math.Min(100, load + (rpm - setpt) * 0.02))
             Case "R"c
                 load = Math.Min(100, setpt / 100 * (5 + 0.000004 * rpm * rpm) / NmPerLoad)
         End Select
-        Dim friction As Double = If(rpm > 0, 2 + 0.002 * rpm, 0)
+        Dim friction As Double = If(rpm > 0, 3 + 0.003 * rpm, 0)
         rpm = Math.Max(0, rpm + (engine - BrakeTorque() - friction) / Inertia * dt * 60 / (2 * Math.PI))
         Dim maxRpm As Integer = block(26) + 256 * block(27)
         If maxRpm > 0 AndAlso rpm > maxRpm Then alarm = alarm Or 8
