@@ -90,7 +90,7 @@ Partial Public Class DynoMonitor
             RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)
             analog(12) = analog(12) * anafilt(12) + (1 - anafilt(12)) * ((Val(Mid(RXtxt, 1, InStr(RXtxt, " "))) * 5.0R) / 1023.0R * anafact(12) + anaofs(12))
             RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)
-            analog(13) = analog(13) * anafilt(13) + (1 - anafilt(13)) * ((Val(RXtxt) * 5.0R) / 1023.0R * anafact(13) + anaofs(13))
+            analog(13) = analog(13) * anafilt(13) + (1 - anafilt(13)) * ((Val(Mid(RXtxt, 1, InStr(RXtxt & " ", " "))) * 5.0R) / 1023.0R * anafact(13) + anaofs(13))
 
             If SAEauto AndAlso Len(RXtxt) > 4 Then
                 RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)

@@ -321,6 +321,7 @@ Partial Public Class DynoMonitor
          If remoff Then
           Console.Write("Click Load: ")
           If Not loadon Then
+           loadon = True
            loadmode = LastLMode
            Console.WriteLine("ON Mode:" + Str(loadmode))
            Select Case loadmode 'LastLMode
@@ -339,7 +340,6 @@ Partial Public Class DynoMonitor
              pullmode = 5
              CBAcel.Checked = True
            End Select
-           loadon = True
            TBMode.Text = prevmode
           Else
            loadon = False

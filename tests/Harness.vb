@@ -23,6 +23,13 @@ Public Module Harness
         Return form
     End Function
 
+    '''<summary>The main form once the controller's frames come in.</summary>
+    Public Function Live() As Global.DynoMonitor.DynoMonitor
+        Dim d = Dyno()
+        Assert.True(WaitFor(Function() d.ComBut.BackColor = Color.LightGreen AndAlso d.TextBox1.Text.StartsWith("Z"), 20), "no frames")
+        Return d
+    End Function
+
     Public ReadOnly Property CalFile As String
         Get
             Return Path.Combine(Folder, "TestCal.CSV")

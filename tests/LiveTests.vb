@@ -6,7 +6,7 @@ Public Class LiveTests
 
     <Fact>
     Public Sub FramesBecomeChannelValuesDisplaysAndPower()
-        Dim d = Dyno()
+        Dim d = Live()
         Control("throttle=40", "a1=2.0")
         Assert.True(WaitFor(Function() Analog(1) > 500, 30))
         UI(Sub()
@@ -24,7 +24,7 @@ Public Class LiveTests
 
     <Fact>
     Public Sub StoppedFramesTurnComButRedAndSendVAgainGarbledFramesAreShown()
-        Dim d = Dyno()
+        Dim d = Live()
         Dim before = Commands().Count(Function(c) c = "V")
         UI(Sub() CType(Member("COMport"), IO.Ports.SerialPort).Write("v"))
         Assert.True(WaitFor(Function() d.ComBut.BackColor = Color.Red, 5))
@@ -46,7 +46,7 @@ Public Class LiveTests
 
     <Fact>
     Public Sub LogRowsComeEveryFrameButLogPicksAnotherFileButSavAppendsPoints()
-        Dim d = Dyno()
+        Dim d = Live()
         Dim log = Path.Combine(Folder, "TestLOG.CSV")
         Dim rows = ReadShared(log).Length
         Thread.Sleep(1500)

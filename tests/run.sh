@@ -9,7 +9,7 @@ runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9
 cd "$out"
 set +e
 MONO_IOMAP=all LD_PRELOAD="$out/ptyfix.so" xvfb-run -a -s "-screen 0 1280x1024x24" \
-    mono "$runner" DynoMonitor.Tests.dll -noshadow -noappdomain -parallel none -verbose | tee "$out/results.txt"
+    mono --debug "$runner" DynoMonitor.Tests.dll -noshadow -noappdomain -parallel none -verbose "$@" | tee "$out/results.txt"
 status=${PIPESTATUS[0]}
 total=$(grep -oE 'Total: [0-9]+' "$out/results.txt" | tail -1 | grep -oE '[0-9]+')
 failed=$(grep -oE 'Failed: [0-9]+' "$out/results.txt" | tail -1 | grep -oE '[0-9]+')
