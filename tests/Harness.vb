@@ -83,9 +83,17 @@ Public Module Harness
         End While
     End Sub
 
-    ''' <summary>Writes the stand-ins' control file: throttle, analog volts, weather.</summary>
+    Private ReadOnly Inputs As New Dictionary(Of String, String) From {{"throttle", "0"}, {"a1", "2.0"}, {"a4", "5"}}
+
+    ''' <summary>Sets inputs of the stand-ins' control file ("throttle=60", "a4=2.4") and writes it.</summary>
     Public Sub Control(ParamArray settings As String())
-        File.WriteAllLines(Path.Combine(Folder, "control.txt"), settings)
+        For Each setting In settings
+            Inputs(setting.Split("="c)(0)) = setting.Split("="c)(1)
+        Next
+        ' Replaced by a rename, so the stand-ins never read a half-written file.
+        File.WriteAllLines(Path.Combine(Folder, "control.new"), Inputs.Select(Function(kv) kv.Key & "=" & kv.Value))
+        File.Delete(Path.Combine(Folder, "control.txt"))
+        File.Move(Path.Combine(Folder, "control.new"), Path.Combine(Folder, "control.txt"))
     End Sub
 
     ''' <summary>The commands the controller stand-in received, one a line.</summary>
