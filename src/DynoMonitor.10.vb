@@ -271,7 +271,7 @@ Partial Public Class DynoMonitor
                 ' runfile is the path up to the first dot anywhere in it. For example,
                 ' C:\Data\Car1.csv gives runfile C:\Data\Car1, VehID Car1 and DataPath C:\Data.
                 runfile = Mid(rundatafile, 1, InStr(rundatafile, ".") - 1)
-                VehID = runfile.Substring(runfile.LastIndexOf("\") + 1)
+                VehID = runfile.Substring(runfile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                 DataPath = Mid(runfile, 1, Len(runfile) - Len(VehID) - 1)
                 ButRunFile.Text = VehID
                 ' A new run file restarts the run count at 0.
