@@ -233,7 +233,7 @@ Partial Public Class FComp
     ''' Running average over GraFilt points ending at row i; GraFilt 0 leaves the value as it is.
     ''' </summary>
     Private Function Filt(ByVal n As Integer, ByVal i As Integer, ByVal c As Integer) As Double
-        Dim first As Integer = Math.Max(1, i - DynoMonitor.GraFilt + 1)
+        Dim first As Integer = Math.Max(1, i - Math.Max(DynoMonitor.GraFilt, 1) + 1)
         Dim sum As Double = 0
         For k = first To i
             sum += FileDat(n, k, c)

@@ -6,12 +6,12 @@ Public Class PullTests
         Return Global.DynoMonitor.DefineGlobals.Speed1
     End Function
 
-    Private Shared Sub Raise(target As Control, method As String, e As EventArgs)
+    Friend Shared Sub Raise(target As Control, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
     End Sub
 
     ''' <summary>Turns one of the AUTOMATIC OPTIONS buttons to the state asked for.</summary>
-    Private Shared Sub Toggle(button As Button, flag As String, wanted As Boolean)
+    Friend Shared Sub Toggle(button As Button, flag As String, wanted As Boolean)
         If CBool(Member(flag)) <> wanted Then UI(Sub() button.PerformClick())
         Assert.Equal(wanted, CBool(Member(flag)))
     End Sub
