@@ -460,7 +460,6 @@ Partial Public Class DynoMonitor
         ' The 100 ms timeout applies to each byte. A controller that stops early ends the loop
         ' with a TimeoutException.
         COMport.ReadTimeout = 100
-        COMport.DiscardNull = False
         COMport.Write("D")  ' Get Controller Cal Array
         Try
 

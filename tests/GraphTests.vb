@@ -31,7 +31,7 @@ Public Class GraphTests
         PullTests.Arm(d.CB2Point)
         PullTests.Pull()
         Assert.True(UI(Function() fg.Visible AndAlso fg.L2.Visible AndAlso fg.Chart1.Series(2 * CInt(Member("dic")) - 2).Points.Count > 5))
-        UI(Sub() PullTests.Raise(fg.Chart1, "OnClick", EventArgs.Empty))
+        UI(Sub() Raise(fg.Chart1, "OnClick", EventArgs.Empty))
         Assert.False(UI(Function() fg.Visible))
         Assert.Equal("INSTAGRAF", UI(Function() d.BUTINSTA.Text))
         Assert.False(CBool(Member("play")))
@@ -68,7 +68,7 @@ Public Class GraphTests
         Answer(saved)
         Assert.True(WaitFor(Function() fc.Panel3.Visible AndAlso fc.Chart1.Series(5).Points.Count = points))
 
-        UI(Sub() PullTests.Raise(fc.Chart1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, fc.Chart1.Width \ 2, 100, 0)))
+        UI(Sub() Raise(fc.Chart1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, fc.Chart1.Width \ 2, 100, 0)))
         UI(Sub()
                Dim ax = fc.Chart1.ChartAreas(0).AxisX
                Assert.Equal("Dyno Speed", fc.LabX.Text)

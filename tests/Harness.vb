@@ -122,6 +122,19 @@ Public Module Harness
         End Using
     End Function
 
+    ''' <summary>Raises an event of the form or a control as Windows would, through its On method.</summary>
+    Public Sub Raise(target As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Flags).Invoke(target, {e})
+    End Sub
+
+    Public Function Speed() As Double
+        Return Global.DynoMonitor.DefineGlobals.Speed1
+    End Function
+
+    Public Function Analog(ch As Integer) As Double
+        Return Global.DynoMonitor.DefineGlobals.analog(ch)
+    End Function
+
     ''' <summary>Runs an action on the UI thread without waiting, for one that opens a modal dialog.</summary>
     Public Sub Later(a As Action)
         Dyno().BeginInvoke(a)
@@ -137,7 +150,7 @@ Public Module Harness
                                 dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                 Return dialog IsNot Nothing
                             End Function), "no dialog opened")
-        Return UI(Function()
+        Answer = UI(Function()
                       Dim all = Descendants(dialog).ToList()
                       Dim said = String.Join(" ", all.OfType(Of Label).Select(Function(l) l.Text))
                       If text IsNot Nothing Then
@@ -148,6 +161,7 @@ Public Module Harness
                       press.PerformClick()
                       Return said
                   End Function)
+        WaitFor(Function() Not dialog.Visible)
     End Function
 
     Private Iterator Function Descendants(c As Control) As IEnumerable(Of Control)
@@ -159,12 +173,28 @@ Public Module Harness
         Next
     End Function
 
+    ''' <summary>
+    ''' Runs a function on the UI thread and returns its result. A dialog that nobody answers would
+    ''' hold the call for ever, so after a minute it fails with what the dialog says, and closes it.
+    ''' </summary>
     Public Function UI(Of T)(f As Func(Of T)) As T
-        Return DirectCast(Dyno().Invoke(f), T)
+        Dim pending = Dyno().BeginInvoke(f)
+        If Not pending.AsyncWaitHandle.WaitOne(60000) Then
+            Dim said = ""
+            For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                said &= dialog.Text & ": " & String.Join(" ", Descendants(dialog).Select(Function(c) c.Text)) & " "
+                dialog.BeginInvoke(New Action(AddressOf dialog.Close))
+            Next
+            Throw New TimeoutException("The UI thread is held by: " & said)
+        End If
+        Return DirectCast(Dyno().EndInvoke(pending), T)
     End Function
 
     Public Sub UI(a As Action)
-        Dyno().Invoke(a)
+        UI(Function()
+               a()
+               Return True
+           End Function)
     End Sub
 
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 10) As Boolean

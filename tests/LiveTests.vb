@@ -1,9 +1,5 @@
 Public Class LiveTests
 
-    Private Shared Function Analog(ch As Integer) As Double
-        Return Global.DynoMonitor.DefineGlobals.analog(ch)
-    End Function
-
     <Fact>
     Public Sub FramesBecomeChannelValuesDisplaysAndPower()
         Dim d = Live()

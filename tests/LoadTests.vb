@@ -1,15 +1,4 @@
-Imports System.Reflection
-
 Public Class LoadTests
-
-    Private Shared Function Speed() As Double
-        Return Global.DynoMonitor.DefineGlobals.Speed1
-    End Function
-
-    ''' <summary>Raises an event of the form or a control as Windows would, through its On method.</summary>
-    Private Shared Sub Raise(target As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
-    End Sub
 
     <Fact>
     Public Sub ManualSpeedAndRoadModesTargetsStepsKeysPresetAndLoadOnOff()

@@ -1,14 +1,4 @@
-Imports System.Reflection
-
 Public Class PullTests
-
-    Private Shared Function Speed() As Double
-        Return Global.DynoMonitor.DefineGlobals.Speed1
-    End Function
-
-    Friend Shared Sub Raise(target As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
-    End Sub
 
     ''' <summary>Turns one of the AUTOMATIC OPTIONS buttons to the state asked for.</summary>
     Friend Shared Sub Toggle(button As Button, flag As String, wanted As Boolean)

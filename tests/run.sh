@@ -8,7 +8,7 @@ gcc -shared -fPIC -O2 -o "$out/ptyfix.so" "$root/stubs/ptyfix/ptyfix.c" -ldl
 runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -path '*net472/xunit.console.exe' | head -1)
 cd "$out"
 set +e
-MONO_IOMAP=all LD_PRELOAD="$out/ptyfix.so" xvfb-run -a -s "-screen 0 1280x1024x24" \
+MONO_IOMAP=all LD_PRELOAD="$out/ptyfix.so" timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" \
     mono --debug "$runner" DynoMonitor.Tests.dll -noshadow -noappdomain -parallel none -verbose "$@" | tee "$out/results.txt"
 status=${PIPESTATUS[0]}
 total=$(grep -oE 'Total: [0-9]+' "$out/results.txt" | tail -1 | grep -oE '[0-9]+')

@@ -191,7 +191,11 @@ Module Controller
                                       Counts("a1"), Counts("a2"), Counts("a3"), Counts("a4"),
                                       (Inp("press", 101.3) - 10) * 10, Inp("temp", 25), Inp("rh", 50))
             End SyncLock
-            If streaming Then Send(Text.Encoding.ASCII.GetBytes(frame))
+            Try
+                If streaming Then Send(Text.Encoding.ASCII.GetBytes(frame))
+            Catch ex As IOException
+                Return ' the link closed
+            End Try
         Loop
     End Sub
 
