@@ -266,6 +266,8 @@ Partial Public Class DynoMonitor
         ' Chart1 gets torque on even series and power on odd ones: dic = 1 gives 0 and 1, and dic
         ' = 4 gives 6 and 7. Chart2 gets AFR on series 0 to 3. These indices hold only if both
         ' charts start with no series.
+        fgraf.Chart1.Series.Clear()
+        fgraf.Chart2.Series.Clear()
         For dic = 1 To 4
             With fgraf.Chart1
                 .Series.Add("Torq" & Str(dic))

@@ -178,6 +178,7 @@ Public Module Harness
     ''' hold the call for ever, so after a minute it fails with what the dialog says, and closes it.
     ''' </summary>
     Public Function UI(Of T)(f As Func(Of T)) As T
+        If Not Dyno().InvokeRequired Then Return f()
         Dim pending = Dyno().BeginInvoke(f)
         If Not pending.AsyncWaitHandle.WaitOne(60000) Then
             Dim said = ""

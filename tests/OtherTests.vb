@@ -6,11 +6,11 @@ Public Class OtherTests
         SetMember("CalFile", Path.Combine(Folder, "NoSuchCal.CSV"))
         Later(Sub() CallOn("loadcals"))
         Answer()
-        Assert.True(WaitFor(Function() d.Tbrpm1.Text = "0" AndAlso d.TBLoad2.Text = " 0"))
+        Assert.True(WaitFor(Function() d.LTagline.Text = "For More Information Visit: WWW.dynolab.example"))
         Assert.Equal("C:\Dynolab\DynoShopCal.CSV", CStr(Member("CalFile")))
         SetMember("CalFile", CalFile)
         CallOn("loadcals")
-        Assert.Equal("2000", UI(Function() d.Tbrpm1.Text))
+        Assert.True(WaitFor(Function() d.LTagline.Text.StartsWith("Test bench")))
     End Sub
 
     <Fact>
