@@ -181,12 +181,8 @@ Public Class CalTests
         Assert.Equal("ENGINE", UI(Function() d.TogRPM.Text))
         CallOn("savecal")
         Assert.Equal(saved, File.ReadAllText(CalFile))
-        OpenCals(d)
-        UI(Sub()
-               d.TogRPM.PerformClick()
-               d.Cals.CBSAEComp.Checked = False
-               d.Cals.Button1.PerformClick()
-           End Sub)
+        File.WriteAllText(CalFile, first)
+        CallOn("loadcals")
     End Sub
 
 End Class

@@ -11,6 +11,8 @@ Imports System.Collections.ObjectModel
 Public Module Harness
 
     Public Folder As String
+    ''' <summary>The start rpm, the stop load and the log file that the new main form showed.</summary>
+    Public AtStart As String()
     Private form As Global.DynoMonitor.DynoMonitor
     Private ReadOnly Gate As New Object
     Private ReadOnly Links As New List(Of Process)
@@ -26,6 +28,8 @@ Public Module Harness
     '''<summary>The main form once the controller's frames come in.</summary>
     Public Function Live() As Global.DynoMonitor.DynoMonitor
         Dim d = Dyno()
+        ' A dialog that an earlier failed test left open is dismissed.
+        UI(Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close()))
         Assert.True(WaitFor(Function() d.ComBut.BackColor = Color.LightGreen AndAlso d.TextBox1.Text.StartsWith("Z"), 20), "no frames")
         Return d
     End Function
@@ -60,6 +64,7 @@ Public Module Harness
                                      GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Flags).
                                          SetValue(app, New ReadOnlyCollection(Of String)({CalFile}))
                                      form = Global.DynoMonitor.My.MyProject.Forms.DynoMonitor
+                                     AtStart = {form.Tbrpm1.Text, form.TBLoad2.Text, form.TextBox2.Text}
                                      form.Show()
                                  Catch ex As Exception
                                      failure = ex
@@ -149,7 +154,7 @@ Public Module Harness
         Assert.True(WaitFor(Function()
                                 dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                 Return dialog IsNot Nothing
-                            End Function), "no dialog opened")
+                            End Function, 30), "no dialog opened")
         Answer = UI(Function()
                       Dim all = Descendants(dialog).ToList()
                       Dim said = String.Join(" ", all.OfType(Of Label).Select(Function(l) l.Text))

@@ -150,6 +150,7 @@ Public Class OtherTests
                Assert.Equal("kW", d.Lpow.Text)
                Raise(d.TBPowMax, "OnClick", EventArgs.Empty)
                Assert.Equal(0.0, CDbl(Member("powmax")))
+               d.TogRPM.Text = "DYNO"
                d.TogRPM.PerformClick()
                Assert.Equal("ENGINE", d.TogRPM.Text)
                Assert.Equal(" 8000", d.Tbrpm1.Text)

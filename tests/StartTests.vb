@@ -3,8 +3,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartReadsTheCalibrationFileOpensItsPortAndWritesTheLogHeader()
         Dim d = Dyno()
-        Assert.Equal("2000", UI(Function() d.Tbrpm1.Text))
-        Assert.Equal(" 20", UI(Function() d.TBLoad2.Text))
+        Assert.Equal({"2000", " 20", Path.Combine(Folder, "TestLOG.CSV")}, AtStart)
         Assert.True(UI(Function() CType(Member("COMport"), IO.Ports.SerialPort).IsOpen))
         Dim log = ReadShared(Path.Combine(Folder, "TestLOG.CSV"))
         Assert.StartsWith("""Time"",""Dyno Speed"",""Engine Speed""", log(1))
