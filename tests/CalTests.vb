@@ -73,8 +73,8 @@ Public Class CalTests
         Dim d = Live()
         For Each choice In {"OK", "Cancel"}
             Dim before = CDbl(Member("frictoff"))
+            Manual(d)
             UI(Sub()
-                   d.CBMan.Checked = True
                    d.ButPreset.PerformClick()
                End Sub)
             Control("throttle=60")
@@ -128,11 +128,13 @@ Public Class CalTests
         UI(Sub() cc.ButBurn.PerformClick())
         Assert.True(Received(Function(c) c = "G", n))
         Assert.Equal(block.Select(Function(b) CByte(b)).ToArray(), File.ReadAllBytes(Path.Combine(Folder, "controller.cal")))
+        Manual(d)
+        UI(Sub() d.ButPreset.PerformClick())
+        Thread.Sleep(500)
         UI(Sub() cc.ButTare.PerformClick())
         Assert.True(Received(Function(c) c = "Z", n))
 
         UI(Sub()
-               d.CBMan.Checked = True
                d.TBTarg.Text = "20"
                Raise(d.TBTarg, "OnLostFocus", EventArgs.Empty)
            End Sub)
@@ -183,6 +185,7 @@ Public Class CalTests
         Assert.Equal(saved, File.ReadAllText(CalFile))
         File.WriteAllText(CalFile, first)
         CallOn("loadcals")
+        UI(Sub() d.Logging.Checked = True)
     End Sub
 
 End Class

@@ -132,6 +132,14 @@ Public Module Harness
         GetType(Control).GetMethod(method, Flags).Invoke(target, {e})
     End Sub
 
+    ''' <summary>Manual load mode, chosen afresh so that its handler runs even if it was chosen.</summary>
+    Public Sub Manual(d As Global.DynoMonitor.DynoMonitor)
+        UI(Sub()
+               d.CBMan.Checked = False
+               d.CBMan.Checked = True
+           End Sub)
+    End Sub
+
     Public Function Speed() As Double
         Return Global.DynoMonitor.DefineGlobals.Speed1
     End Function

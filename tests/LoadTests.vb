@@ -4,8 +4,8 @@ Public Class LoadTests
     Public Sub ManualSpeedAndRoadModesTargetsStepsKeysPresetAndLoadOnOff()
         Dim d = Live()
         Dim n = Commands().Length
+        Manual(d)
         UI(Sub()
-               d.CBMan.Checked = True
                d.TBTarg.Text = "20"
                Raise(d.TBTarg, "OnLostFocus", EventArgs.Empty)
            End Sub)
@@ -40,7 +40,7 @@ Public Class LoadTests
         UI(Sub() d.Button1.PerformClick())
         Assert.True(Received(Function(c) c = "R100", n))
         Assert.True(UI(Function() d.CBRoad.Checked))
-        UI(Sub() d.CBMan.Checked = True)
+        Manual(d)
     End Sub
 
     <Fact>
@@ -79,8 +79,8 @@ Public Class LoadTests
     <Fact>
     Public Sub BrakeLoadsTheRollerDownToStartRpmAndRollerBrakeReleasesAfterFourSeconds()
         Dim d = Live()
+        Manual(d)
         UI(Sub()
-               d.CBMan.Checked = True
                d.ButPreset.PerformClick()
            End Sub)
         Control("throttle=100")
@@ -108,8 +108,8 @@ Public Class LoadTests
     <Fact>
     Public Sub RemoteBoxStepsTheLoadSwitchesItOffAndOnAndBrakes()
         Dim d = Live()
+        Manual(d)
         UI(Sub()
-               d.CBMan.Checked = True
                d.TBTarg.Text = "20"
                Raise(d.TBTarg, "OnLostFocus", EventArgs.Empty)
            End Sub)

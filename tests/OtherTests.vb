@@ -11,6 +11,7 @@ Public Class OtherTests
         SetMember("CalFile", CalFile)
         CallOn("loadcals")
         Assert.True(WaitFor(Function() d.LTagline.Text.StartsWith("Test bench")))
+        UI(Sub() d.Logging.Checked = True)
     End Sub
 
     <Fact>
