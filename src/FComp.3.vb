@@ -242,11 +242,19 @@ Partial Public Class FComp
     End Function
 
     ''' <summary>
+    ''' The row of ind that picks run n's columns: row 1 for the current run, row 2 for the others
+    ''' unless GAxSame or row 2 was never set.
+    ''' </summary>
+    Private Function AxisRow(ByVal n As Integer) As Integer
+        Return If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+    End Function
+
+    ''' <summary>
     ''' Draws run n with the columns chosen in ind: Y1 and Y2 on Chart1 (Y2 on the secondary axis),
     ''' Y3 on Chart2 with the TARGET line, all three on Chart3 when AnaGrTop.
     ''' </summary>
     Public Sub plot(ByVal n As Integer)
-        Dim r As Integer = If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+        Dim r As Integer = AxisRow(n)
         Dim cx As Integer = ind(r, 1), c1 As Integer = ind(r, 2), c2 As Integer = ind(r, 3), c3 As Integer = ind(r, 4)
         Dim cnt As Integer = If(n = 1, DynoMonitor.points, runpts(n))
         runpts(n) = cnt
@@ -334,7 +342,7 @@ Partial Public Class FComp
         Dim outs(,) As Label = {{LX1, Ly11, Lz1, Lw1}, {LX2, Ly21, Lz2, Lw2}}
         For n = 1 To 2
             If n = 2 And (Not on2 Or runpts(2) = 0) Then Exit For
-            Dim r As Integer = If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+            Dim r As Integer = AxisRow(n)
             Dim best As Integer = 1
             For i = 1 To runpts(n)
                 If Math.Abs(FileDat(n, i, ind(r, 1)) - xv) < Math.Abs(FileDat(n, best, ind(r, 1)) - xv) Then best = i
@@ -424,7 +432,7 @@ Partial Public Class FComp
             rep.WriteLine(Tbtit.Text & "," & LID.Text & ",Picture: " & jpg)
             For n = 1 To 4
                 If runpts(n) = 0 Then Continue For
-                Dim r As Integer = If(n = 1 Or DynoMonitor.GAxSame Or ind(2, 1) = 0, 1, 2)
+                Dim r As Integer = AxisRow(n)
                 rep.WriteLine()
                 rep.WriteLine("Run " & If(n = 1, Lrun1.Text, runnum(n)) & ",Points," & runpts(n))
                 For c = 1 To 4
