@@ -59,6 +59,9 @@ Public Module Harness
         Dim ready As New ManualResetEvent(False)
         Dim failure As Exception = Nothing
         Dim ui As New Thread(Sub()
+                                 ' When the run ends Mono aborts this thread; without a handler, an abort inside a
+                                 ' window message would make Windows Forms exit the program through its closing prompt.
+                                 AddHandler Application.ThreadException, Sub(sender, e) Console.WriteLine(e.Exception)
                                  Try
                                      Dim app = Global.DynoMonitor.My.MyProject.Application
                                      GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Flags).
