@@ -97,6 +97,11 @@ Public Class GraphTests
         Later(Sub() fc.ButPrint.PerformClick())
         Answer(Path.Combine(Folder, "graf.JPG"))
         Assert.True(WaitFor(Function() File.Exists(Path.Combine(Folder, "graf.JPG"))))
+        Dim pdf = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim clicked = DateTime.Now
+        Later(Sub() fc.BtPrint.PerformClick())
+        Answer(button:="OK")
+        Assert.True(WaitFor(Function() Directory.Exists(pdf) AndAlso Directory.GetFiles(pdf).Any(Function(f) File.GetLastWriteTime(f) > clicked), 30), "nothing printed")
         Later(Sub() fc.ButRep.PerformClick())
         Answer(Path.Combine(Folder, "report.JPG"))
         Assert.True(WaitFor(Function() File.Exists(Path.Combine(Folder, "report.CSV"))))
