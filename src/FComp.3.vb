@@ -325,7 +325,7 @@ Partial Public Class FComp
 
     ''' <summary>
     ''' The cursor: a click sets xmark to its share of the X axis; Nothing keeps xmark. Each shown
-    ''' run's values at the cursor go into the cursor labels.
+    ''' run's X at the cursor and its averaged Y values go into the cursor labels.
     ''' </summary>
     Public Sub Chrt1Stats(ByVal e As MouseEventArgs)
         Dim ax = If(DynoMonitor.AnaGrTop, Chart3, Chart1).ChartAreas(0).AxisX
@@ -348,7 +348,7 @@ Partial Public Class FComp
                 If Math.Abs(FileDat(n, i, ind(r, 1)) - xv) < Math.Abs(FileDat(n, best, ind(r, 1)) - xv) Then best = i
             Next
             For c = 0 To 3
-                outs(n - 1, c).Text = Filt(n, best, ind(r, c + 1)).ToString("N1")
+                outs(n - 1, c).Text = If(c = 0, FileDat(n, best, ind(r, 1)), Filt(n, best, ind(r, c + 1))).ToString("N1")
             Next
         Next
     End Sub

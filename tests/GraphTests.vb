@@ -88,6 +88,10 @@ Public Class GraphTests
                Dim y = fc.Chart3.Series(0).Points.Select(Function(p) p.YValues(0)).ToList()
                Dim raw = fc.FileDat
                Assert.Equal((raw(1, 3, 6) + raw(1, 4, 6) + raw(1, 5, 6)) / 3, y(4), 6)
+               fc.Chart3.Refresh()
+               Raise(fc.Chart3, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, fc.Chart3.Width \ 2, 100, 0))
+               Dim cursor = fc.Chart3.ChartAreas(0).CursorX.Position
+               Assert.Equal(fc.Chart3.Series(0).Points.OrderBy(Function(p) Math.Abs(p.XValue - cursor)).First().XValue.ToString("N1"), fc.LX1.Text)
                fc.Button2.PerformClick()
                setup.TBAnaTarg.Text = "0"
                setup.ButAnaGraf.PerformClick()

@@ -74,10 +74,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
     End Class
 
+    ''' <summary>Repaints the chart that holds its series when points are added or cleared.</summary>
     Public Class DataPointCollection
         Inherits List(Of DataPoint)
+        Friend Chart As Control
         Public Sub AddXY(x As Object, y As Object)
             Add(New DataPoint(Convert.ToDouble(x), Convert.ToDouble(y)))
+            Chart?.Invalidate()
+        End Sub
+        Public Shadows Sub Clear()
+            MyBase.Clear()
+            Chart?.Invalidate()
         End Sub
     End Class
 
@@ -109,8 +116,14 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class SeriesCollection
         Inherits NamedCollection(Of Series)
-        Friend Sub New()
+        Private ReadOnly chart As Chart
+        Friend Sub New(chart As Chart)
             MyBase.New(Function(s) s.Name)
+            Me.chart = chart
+        End Sub
+        Public Overloads Sub Add(item As Series)
+            MyBase.Add(item)
+            item.Points.Chart = chart
         End Sub
         Public Overloads Function Add(name As String) As Series
             Dim s As New Series With {.Name = name}
@@ -137,7 +150,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Inherits Control
         Implements Global.System.ComponentModel.ISupportInitialize
 
-        Public ReadOnly Property Series As New SeriesCollection
+        Public ReadOnly Property Series As SeriesCollection
         Public ReadOnly Property ChartAreas As New NamedCollection(Of ChartArea)(Function(a) a.Name)
         Public ReadOnly Property Legends As New NamedCollection(Of Legend)(Function(l) l.Name)
         Public ReadOnly Property DataManipulator As DataManipulator
@@ -146,6 +159,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property BackImageTransparentColor As Color
 
         Public Sub New()
+            Series = New SeriesCollection(Me)
             DataManipulator = New DataManipulator(Me)
             DoubleBuffered = True
             BackColor = Color.White
