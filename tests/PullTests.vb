@@ -13,8 +13,7 @@ Public Class PullTests
         UI(Sub()
                d.CB2Point.Checked = False
                d.CBAcel.Checked = False
-               d.CBMan.Checked = False
-               d.CBMan.Checked = True
+               Manual(d)
                d.TBTarg.Text = "60"
                Raise(d.TBTarg, "OnLostFocus", EventArgs.Empty)
            End Sub)
