@@ -101,8 +101,8 @@ Partial Public Class DynoMonitor
     End Sub
     Private Sub ButBrek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBrek.Click
         If brekon = False Then
-            TBMode.Text = rembreks(lang)
             brek()
+            TBMode.Text = rembreks(lang)
         Else : brekrelease()
         End If
     End Sub
@@ -334,10 +334,12 @@ Partial Public Class DynoMonitor
 
         g = Graphics.FromImage(bm)
         g.CopyFromScreen(origin.X, origin.Y, 0, 0, bm.Size)
+        g.Dispose()
 
         path = InputBox("Enter Filename for Screen Shot", "", "C:\DynoShots\EZDyno.JPG", -1, -1)
         ' An empty filename skips the save.
         If path <> "" Then bm.Save(path, Imaging.ImageFormat.Jpeg)
+        bm.Dispose()
     End Sub
     ''' <summary>
     ''' This handles MouseDown rather than Click, so it can tell the right button from the others.

@@ -6,8 +6,8 @@ Partial Public Class DynoMonitor
 
     ''' <summary>
     ''' Packs the controller calibration editor into bytes 1..51 of one 52-byte block, with byte 0
-    ''' as the command byte. Every ContCal value must end in 0..255, because copying it into the
-    ''' Byte array throws an overflow error otherwise.
+    ''' as the command byte. Every ContCal value is held to 0..255 before the checksum, because
+    ''' copying it into the Byte array throws an overflow error otherwise.
     ''' </summary>
     Private Sub Z_SetCC() Handles contcals.SetCC
         Dim Tbytes(100) As Byte
@@ -37,8 +37,8 @@ Partial Public Class DynoMonitor
         End If
 
         ' A 16-bit value is split into low byte at the lower index and high byte at the next. For
-        ' example, 1000 gives high 3 and low 232. Inputs above 65535 give a high byte that cannot
-        ' fit in a byte.
+        ' example, 1000 gives high 3 and low 232. Inputs above 65535 give a high byte that is held
+        ' to 255.
         ContCal(4) = Int(Val(contcals.TextBox23.Text) / 256)
         ContCal(3) = Val(contcals.TextBox23.Text) - 256 * ContCal(4)
 
@@ -137,6 +137,7 @@ Partial Public Class DynoMonitor
         ' the checksum itself.
         iz = 0
         For i = 1 To 51
+            ContCal(i) = Max(0, Min(255, ContCal(i)))
             If i <> 43 Then iz += ContCal(i)
         Next
         ' Bit 7 of byte 43 acts as the enable flag. When it is set, the low seven bits carry the
@@ -344,7 +345,6 @@ Partial Public Class DynoMonitor
         INSTLeft = fgraf.Left
         INSTWidth = fgraf.Width
         INSTHeight = fgraf.Height
-        fgraf.Hide()
         If play = True Then
             play = False
             BUTINSTA.Text = "INSTAGRAF"
@@ -363,6 +363,7 @@ Partial Public Class DynoMonitor
                 Next j
             End If
         End If
+        fgraf.Hide()
     End Sub
 
     ''' <summary>

@@ -372,11 +372,10 @@ Partial Public Class DynoMonitor
                     If tempstr.Contains("COM") Then
                         If tempstr.Contains("Prolific") Then
 
-                            Dim regex As New System.Text.RegularExpressions.Regex("[^0-9]")
-                            ' Every non-digit is removed, so a name like "Prolific USB-to-Serial
-                            ' Comm Port (COM5)" leaves "5". Any other digits in the name are kept
-                            ' as well.
-                            tempstr = regex.Replace(tempstr, String.Empty)
+                            Dim regex As New System.Text.RegularExpressions.Regex("COM(\d+)")
+                            ' Only the number after COM is kept, so a name like "Prolific
+                            ' USB-to-Serial Comm Port (COM5)" leaves "5".
+                            tempstr = regex.Match(tempstr).Groups(1).Value
 
                             ' compt ends up as the last Prolific port found and becomes the
                             ' default offered in the port prompt.
@@ -410,9 +409,14 @@ Partial Public Class DynoMonitor
                 If cpstr <> "" Then
                     comBR = Val(cpstr)
                 End If
+                If comBR = 0 Then comBR = 9600
                 COMport.BaudRate = comBR
-                ' This Open is outside the surrounding Try.
-                If compt <> 0 Then COMport.Open()
+                ' A port that fails again is left closed: ComBut can pick another one.
+                Try
+                    If compt <> 0 Then COMport.Open()
+                Catch ex2 As Exception
+                    MsgBox("Problem opening " & comstr & ": " & ex2.Message)
+                End Try
             Else
                 End
             End If
@@ -421,18 +425,20 @@ Partial Public Class DynoMonitor
 
         'setup log output
         SaveFile = UCase(CalFile)
-        If InStr(SaveFile, "CAL") Then
+        ' Where the file name starts: the folders are left as they are.
+        Dim nameAt As Integer = Len(CalFile) - Len(IO.Path.GetFileName(CalFile)) + 1
+        If InStr(nameAt, SaveFile, "CAL") Then
             ' The search runs on the upper-cased copy but slices the original CalFile, so "cal" in
             ' any case is replaced while the rest keeps its case; positions line up because UCase
-            ' keeps the length. InStr gives the first "CAL" anywhere in the full path, directories
-            ' included. Example: "C:\Dyno\Cal7.csv" gives "C:\Dyno\LOG7.csv".
-            SaveFile = Mid(CalFile, 1, InStr(SaveFile, "CAL") - 1) + "LOG" + Mid(CalFile, InStr(SaveFile, "CAL") + 3, Len(CalFile))
-        ElseIf InStr(SaveFile, ".") Then
-            ' With no "CAL" in the path, everything from the first dot of the whole path is cut
-            ' off. Example: "C:\Dyno\run.csv" gives "C:\Dyno\runLOG.CSV".
-            SaveFile = Mid(CalFile, 1, InStr(CalFile, ".") - 1) + "LOG.CSV"
+            ' keeps the length. InStr gives the first "CAL" of the file name. Example:
+            ' "C:\Dyno\Cal7.csv" gives "C:\Dyno\LOG7.csv".
+            SaveFile = Mid(CalFile, 1, InStr(nameAt, SaveFile, "CAL") - 1) + "LOG" + Mid(CalFile, InStr(nameAt, SaveFile, "CAL") + 3, Len(CalFile))
+        ElseIf InStr(nameAt, SaveFile, ".") Then
+            ' With no "CAL" in the file name, everything from its first dot is cut off. Example:
+            ' "C:\Dyno\run.csv" gives "C:\Dyno\runLOG.CSV".
+            SaveFile = Mid(CalFile, 1, InStr(nameAt, CalFile, ".") - 1) + "LOG.CSV"
         Else
-            ' With no dot at all, the suffix is appended to the full name.
+            ' With no dot in the file name, the suffix is appended to the full name.
             SaveFile = CalFile & "LOG.CSV"
         End If
 
@@ -443,7 +449,7 @@ Partial Public Class DynoMonitor
             Dim IFilePath As String = fi.DirectoryName
             Dim IFileName As String = fi.Name
             tempstr = IFileName
-            If InStr(SaveFile, ".") Then
+            If InStr(tempstr, ".") Then
                 ' Example: "LOG7.csv" becomes "LOG7BAK.CSV", cut at the first dot of the file
                 ' name.
                 tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK.CSV"

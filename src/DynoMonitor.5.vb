@@ -161,10 +161,10 @@ Partial Public Class DynoMonitor
             'Calculate the acceleration torque
             If timeav <> 0 Then
                 speedrawd = Speed1 * anafact(1) + anaofs(1)
-                ' A speed change in rpm per interval becomes rad/s^2 through 2*pi/(60*timeav).
-                ' With unit factor and zero offset, 60 rpm over 0.1 s gives 62.8. The timeav <> 0
-                ' test prevents a divide by zero.
-                acell = ((speedrawd - speedrawod) * anafact(1) + anaofs(1)) * 2.0R * Math.PI / (60.0R * timeav)
+                ' A change of the calibrated speed in rpm per interval becomes rad/s^2 through
+                ' 2*pi/(60*timeav): 60 rpm over 0.1 s gives 62.8. The timeav <> 0 test prevents a
+                ' divide by zero.
+                acell = (speedrawd - speedrawod) * 2.0R * Math.PI / (60.0R * timeav)
                 speedrawod = speedrawd
                 torqued += (inert + inerteng) * acell
             End If
@@ -518,14 +518,13 @@ Partial Public Class DynoMonitor
                                     End If
                                 ElseIf timelaps < 8 Then
                                     If loadmode = 4 Then
-                                        ' Example: load 30 after a 4 s pull gives 37.5 here. The
-                                        ' other branch scales the same load to 24.
+                                        ' Example: load 30 after a 4 s pull gives 37.5 here.
                                         load1 = Int(10 * load1 * 5 / timelaps) / 10
                                         load2 = Int(10 * load2 * 5 / timelaps) / 10
                                         TBLoad1.Text = Str(load1)
                                         TBlOAD2.Text = Str(load2)
                                     Else
-                                        load1 = Int(10 * load1 * timelaps / 5) / 10 'Max loading
+                                        load1 = Int(10 * load1 * 5 / timelaps) / 10 'Max loading
                                         If acel > (rpm2 - rpm1) / 10 Then acel = acel * timelaps / 10
                                         TBLoad1.Text = Str(load1)
                                         TBAcel.Text = PullDur.ToString("F1")

@@ -45,6 +45,8 @@ Partial Public Class DynoMonitor
     OBDport.Open()
    Catch e
     Dim sp As String
+    ' This open's own list: the field tempstr2 holds a friction calibration's tag line.
+    Dim tempstr2 As String = ""
     serports = ""
     For Each sp In My.Computer.Ports.SerialPortNames
      serports = serports & sp & ", "
@@ -54,10 +56,10 @@ Partial Public Class DynoMonitor
     For Each device As ManagementObject In query.Get()
      tempstr = device("Name")
      If tempstr.Contains("COM") AndAlso tempstr.Contains("USB Serial Port") Then
-      Dim splitChars As New Regex("[^0-9]")
-      ' Keeps only the digits of a name like "USB Serial Port (COM3)", leaving "3" as a suggested
-      ' port.
-      tempstr = splitChars.Replace(tempstr, String.Empty)
+      Dim splitChars As New Regex("COM(\d+)")
+      ' Keeps only the port number of a name like "USB Serial Port (COM3)", leaving "3" as a
+      ' suggested port.
+      tempstr = splitChars.Match(tempstr).Groups(1).Value
       compt = Val(tempstr)
       tempstr2 = tempstr2 & tempstr & ", "
      End If
@@ -130,9 +132,9 @@ Partial Public Class DynoMonitor
      reading = reading.Replace("1: ", "").Replace("2: ", "").Replace("3: ", "")
     End If
     If FOBD.CBT.Checked And Len(reading) > 3 Then
-     If reading.Substring(2) <> "41" Then
+     If reading.Substring(0, 2) <> "41" Then
       For i = 1 To Len(reading) - 2
-       If Mid(reading, i, 2) = "41" Then reading = Mid(reading, i)
+       If Mid(reading, i, 2) = "41" Then reading = Mid(reading, i) : Exit For
       Next
      End If
     End If
@@ -311,8 +313,8 @@ Partial Public Class DynoMonitor
          TBLoad1.Text = Val(TBLoad1.Text) + 0.5
          TBload1_TextChanged(Nothing, Nothing)
        End Select
-       remoff = False
       End If
+      remoff = False
      Case 0.95 < RemV And RemV < 1.5 '3-Load state
         If fcomp.Visible Then
          fcomp.exitgraf()
@@ -365,8 +367,8 @@ Partial Public Class DynoMonitor
       If remoff Then
        Console.Write("Click Brek: ")
        If Not brekon Then
-        TBMode.Text = rembreks(lang)
         Call brek()
+        TBMode.Text = rembreks(lang)
         Console.WriteLine("ON ")
        Else
         Call brekrelease()

@@ -17,7 +17,7 @@ Partial Public Class DynoMonitor
             Dim fa As New IO.FileInfo(CalFile)
             fpath = fa.DirectoryName : fname = fa.Name
             tempstr = fname
-            If InStr(CalFile, ".") <> 0 Then
+            If InStr(tempstr, ".") <> 0 Then
                 ' The backup name keeps the text before the first dot and adds BAK.CSV, e.g.
                 ' "Dyno.csv" becomes "DynoBAK.CSV".
                 tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK.CSV"
@@ -206,7 +206,7 @@ Partial Public Class DynoMonitor
         cpstr = InputBox("Currently Reading From: " & Str(compt) & vbCr & vbCr & "Available Ports: " & serports, "Enter Dyno Controller Com Port ", Str(compt))
         ' A blank entry or Cancel leaves the port and baud rate as they were.
         If cpstr <> "" Then
-            compt = cpstr
+            compt = Val(cpstr)
             comstr = "COM" & LTrim(Str(compt))
             comstr0 = comBR
             ' When a port was open, the suggested baud rate flips between 9600 and 115200. comstr0
@@ -225,6 +225,7 @@ Partial Public Class DynoMonitor
             If cpstr <> "" Then
                 comBR = Val(cpstr)
             End If
+            If comBR = 0 Then comBR = 9600
 
             COMport.BaudRate = comBR
             COMport.ReadBufferSize = 64
@@ -236,13 +237,17 @@ Partial Public Class DynoMonitor
                     serports = serports & sp & ", "
                 Next
                 ' After a failed open the user is asked again and the baud rate falls back to
-                ' 9600. Entering 0 leaves the port closed.
-                compt = InputBox(comstr & " is unacessable." & vbCr & "Available Ports: " & serports, "Enter Dyno Controller Com Port #", 1, 5, 5)
+                ' 9600. Entering 0 or nothing leaves the port closed, and so does a second failure.
+                compt = Val(InputBox(comstr & " is unacessable." & vbCr & "Available Ports: " & serports, "Enter Dyno Controller Com Port #", 1, 5, 5))
                 comstr = "COM" & LTrim(Str(compt))
                 COMport.PortName = comstr
                 COMport.BaudRate = 9600
                 COMport.ReadBufferSize = 64
-                If compt <> 0 Then COMport.Open()
+                Try
+                    If compt <> 0 Then COMport.Open()
+                Catch ex2 As Exception
+                    MsgBox("Problem opening " & comstr & ": " & ex2.Message)
+                End Try
             End Try
             ' Bytes left over from before the change are dropped so they are not read as new data.
             If COMport.IsOpen Then COMport.DiscardInBuffer()

@@ -22,8 +22,8 @@ Partial Public Class DynoMonitor
                 If CBMan.Checked Then
 
                     If TBTarg.Text = "" Then TBTarg.Text = "0.0"
-                    ' Over 100 resets to 0 rather than clamping at 100.
-                    If Val(TBTarg.Text) > 100 Then TBTarg.Text = "0.0"
+                    ' Over 100 resets to 0 rather than clamping at 100, and so does a negative load.
+                    If Val(TBTarg.Text) > 100 Or Val(TBTarg.Text) < 0 Then TBTarg.Text = "0.0"
                     manload = Val(TBTarg.Text)
 
                     ' Str() puts a leading space before a non-negative number, and Mid(..., 2, Len
@@ -145,6 +145,8 @@ Partial Public Class DynoMonitor
                     rpmload += 100
                     TBTarg.Text = Str(rpmload)
                 End If
+                ' Held at the dyno's maximum, as a typed target is.
+                If rpmload > RPMDynoMax Then rpmload = RPMDynoMax : TBTarg.Text = Str(rpmload * dgr)
 
                 If CBRPM.Checked Then
 
@@ -281,7 +283,7 @@ Partial Public Class DynoMonitor
             If TBLoad2.Text = "" Then TBLoad2.Text = "0"
             If Val(Tbrpm1.Text) < 0 Then Tbrpm1.Text = "0"
             If Val(TBRPM2.Text) < 0 Then TBRPM2.Text = "0"
-            If Val(TBLoad1.Text) < 0 Then Tbrpm1.Text = "0"
+            If Val(TBLoad1.Text) < 0 Then TBLoad1.Text = "0"
             If Val(TBLoad2.Text) < 0 Then TBLoad2.Text = "0"
             If Val(Tbrpm1.Text) > RPMDynoMax * dgr Then Tbrpm1.Text = (RPMDynoMax * dgr).ToString("F0")
             If Val(TBRPM2.Text) > RPMDynoMax * dgr Then TBRPM2.Text = (RPMDynoMax * dgr).ToString("F0")

@@ -116,13 +116,16 @@ Public Class CalTests
                Assert.Equal(" 3", cc.TextBox17.Text)
            End Sub)
         Dim n = Commands().Length
+        Dim byte8 = UI(Function() cc.TextBox6.Text)
         UI(Sub()
                cc.TBMaxRPM.Text = "7000"
+               cc.TextBox6.Text = "300"
                cc.ButSetCC.PerformClick()
            End Sub)
         Assert.True(Received(Function(c) c.StartsWith("L "), n))
         Dim block = Commands().Skip(n).First(Function(c) c.StartsWith("L ")).Substring(2).Split(" "c).Select(Function(b) CInt(b)).ToArray()
         Assert.Equal(7000, block(25) + 256 * block(26))
+        Assert.Equal(255, block(7))
         Dim sum = block.Where(Function(b, i) i <> 42).Sum()
         Assert.Equal(128 + (sum And 127), block(42))
         UI(Sub() cc.ButBurn.PerformClick())
@@ -153,6 +156,7 @@ Public Class CalTests
         UI(Sub()
                cc.TextBox23.Text = "4000"
                cc.TBMaxRPM.Text = "8000"
+               cc.TextBox6.Text = byte8
                cc.ButSetCC.PerformClick()
                cc.ButExit.PerformClick()
                d.ButPreset.PerformClick()

@@ -43,7 +43,8 @@ Public Module Harness
     Private ReadOnly Here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
 
     Private Sub Start()
-        Folder = Path.Combine(Path.GetTempPath(), "dynotest" & Process.GetCurrentProcess().Id)
+        ' A calibration folder: "cal" in its name, which the log's name must not take.
+        Folder = Path.Combine(Path.GetTempPath(), "dynocal" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(Path.Combine(Folder, "C:/Dynolab"))
         Control()
         Dim cal As String = File.ReadAllText(Path.Combine(Here, "DynoShopCal.CSV"))

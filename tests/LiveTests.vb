@@ -14,6 +14,16 @@ Public Class LiveTests
                Assert.Equal(Analog(7) * 4 / 3, Analog(8), 2)
                Assert.Equal(Analog(5) / 4, Analog(6), 2)
                Assert.Equal(14.0, Analog(10), 1)
+               ' The same frame twice: a speed offset adds no acceleration.
+               Dim offset = CType(Member("anaofs"), Single())
+               Dim was = offset(1)
+               offset(1) = 10
+               For i = 1 To 2
+                   SetMember("RXtxt", d.TextBox1.Text)
+                   CallOn("Display")
+               Next
+               offset(1) = was
+               Assert.Equal(0.0F, CSng(Member("acell")))
            End Sub)
         Control("throttle=0")
     End Sub

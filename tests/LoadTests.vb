@@ -74,12 +74,29 @@ Public Class LoadTests
         Assert.True(WaitFor(Function() CType(Member("COMport"), IO.Ports.SerialPort).IsOpen AndAlso CType(Member("COMport"), IO.Ports.SerialPort).BaudRate = 115200))
         Thread.Sleep(500)
         Assert.True(WaitFor(Function() d.ComBut.BackColor = Color.LightGreen))
+        ' A baud rate that is no number means 9600; a second port that fails leaves it closed.
+        Later(Sub() d.ComBut.PerformClick())
+        Answer("99")
+        Answer("fast")
+        Assert.Contains("COM99 is unacessable", Answer("98"))
+        Answer()
+        Assert.False(UI(Function() CType(Member("COMport"), IO.Ports.SerialPort).IsOpen))
+        Later(Sub() d.ComBut.PerformClick())
+        Answer("7")
+        Answer()
+        Assert.True(WaitFor(Function() d.ComBut.BackColor = Color.LightGreen, 5))
     End Sub
 
     <Fact>
     Public Sub BrakeLoadsTheRollerDownToStartRpmAndRollerBrakeReleasesAfterFourSeconds()
         Dim d = Live()
         Manual(d)
+        Assert.True(WaitFor(Function() d.TBMode.Text = "MAN LOAD"))
+        Assert.Equal("MAN LOAD", UI(Function()
+                                        d.ButBrek.PerformClick()
+                                        d.ButBrek.PerformClick()
+                                        Return d.TBMode.Text
+                                    End Function))
         UI(Sub()
                d.ButPreset.PerformClick()
            End Sub)

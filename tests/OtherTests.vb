@@ -104,6 +104,10 @@ Public Class OtherTests
         Dim sent = Commands("obd.log")
         Assert.Equal({"ATZ", "ATSP0", "ATE0"}, sent.Take(3))
         Assert.Contains("010C0D11", sent)
+        ' Trimmed replies keep a data byte of 41 (throttle 25.5 %).
+        UI(Sub() obd.CBT.Checked = True)
+        Control("throttle=25.5")
+        Assert.True(WaitFor(Function() Math.Abs(Analog(24) - 25.5) < 0.5, 20))
         UI(Sub() obd.Bopen.PerformClick())
         Assert.False(CBool(Member("OBDon")))
         UI(Sub()
@@ -116,6 +120,7 @@ Public Class OtherTests
         UI(Sub()
                obd.TBport.Text = "8"
                obd.CB5.Checked = False
+               obd.CBT.Checked = False
                obd.Bsave.PerformClick()
                obd.Bcansel.PerformClick()
            End Sub)
