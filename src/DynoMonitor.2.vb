@@ -497,8 +497,8 @@ Partial Public Class DynoMonitor
         timeav = deltaT
         savecnt = 0 'used for log file cnt
         find = 0
-        ' Skipped when offline, because the port is not open then.
-        If compt <> 0 Then COMport.DiscardInBuffer()
+        ' Skipped when offline or when the port failed to open.
+        If COMport.IsOpen Then COMport.DiscardInBuffer()
         powmax = 0
         savedat = False 'When save dataset buton is pushed, this toggles ON
         ann = ""
