@@ -552,7 +552,6 @@ Partial Public Class DynoMonitor
         PrintBut.BackgroundImageLayout = ImageLayout.Stretch
 
 
-        rs.FindAllControls(Me)
         ' Once a gauge is the parent, Transparent shows the gauge behind the label, and Left and
         ' Top count from the gauge's corner.
         LG1.Parent = Gage1
@@ -585,6 +584,8 @@ Partial Public Class DynoMonitor
         LUG2.Top = 170
         LUG3.Left = 200
         LUG3.Top = 170
+        ' Recorded once the labels sit on their gauges, so their fractions are of the gauge.
+        rs.FindAllControls(Me)
 
         ' This must match the 27 channels written to the log header.
         nch = 27 'number of analog variables

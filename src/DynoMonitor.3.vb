@@ -355,6 +355,8 @@ Partial Public Class DynoMonitor
         g.DrawLine(mypen, PP3, PP2)
         g.DrawLine(blkpen, PP4, PP2)
         g.DrawLine(blkpen, PP5, PP2)
+        mypen.Dispose()
+        blkpen.Dispose()
 
         'If g1 al draws mask for 10 s'
         g1al = False
@@ -404,6 +406,8 @@ Partial Public Class DynoMonitor
         g.DrawLine(mypen, PP3, PP2)
         g.DrawLine(blkpen, PP4, PP2)
         g.DrawLine(blkpen, PP5, PP2)
+        mypen.Dispose()
+        blkpen.Dispose()
         'If g2 al draws mask for 10 s'
         g2al = False
         If analog(g2CH) > anamax(g2CH) Then g2al = True
@@ -451,6 +455,8 @@ Partial Public Class DynoMonitor
         g.DrawLine(mypen, PP3, PP2)
         g.DrawLine(blkpen, PP4, PP2)
         g.DrawLine(blkpen, PP5, PP2)
+        mypen.Dispose()
+        blkpen.Dispose()
         'If g3 al draws mask for 10 s'
         g3al = False
         If analog(g3CH) > anamax(g3CH) Then g3al = True
@@ -496,6 +502,7 @@ Partial Public Class DynoMonitor
     Private Sub Gage1_Ticks()
         ' A cgage outside 0 to 4 keeps the current image, so the ticks are drawn again on top of
         ' what is already there. Reassigning the image drops earlier ticks and alarm marks.
+        Dim oldFace As Image = Gage1.Image
         Select Case cgage
             Case 0 : Gage1.Image = My.Resources.Resources.Gage_2
             Case 1 : Gage1.Image = My.Resources.Resources.Gage_2b
@@ -503,6 +510,7 @@ Partial Public Class DynoMonitor
             Case 3 : Gage1.Image = My.Resources.Resources.Gage_2r
             Case 4 : Gage1.Image = My.Resources.Resources.Gage_2y
         End Select
+        If oldFace IsNot Gage1.Image Then oldFace.Dispose()
 
         Dim PP2, PP3 As Point
         Dim PP4 As Point
@@ -518,11 +526,11 @@ Partial Public Class DynoMonitor
         yw = 377
         PP2.X = xw
         PP2.Y = yw * 0.77
-        Using gr As Graphics = Graphics.FromImage(Gage1.Image)
+        Using gr As Graphics = Graphics.FromImage(Gage1.Image), lblFont As New Font("Arial", 20, FontStyle.Bold), lblBrush As New SolidBrush(Color.Black)
             ' A step of 100 / (major × minor): 10 × 1 gives a step of 10 and 11 ticks, and channel
             ' 1 at 5 × 5 gives a step of 4 and 26 ticks. The next loop draws the main ticks over
             ' these.
-            For ix = 0 To 100 Step 100 / (anaMajTix(g1CH) * anaMinTix(g1CH))  'Major and minor Ticks'
+            For ix = 0 To 100 + 50 / (anaMajTix(g1CH) * anaMinTix(g1CH)) Step 100 / (anaMajTix(g1CH) * anaMinTix(g1CH))  'Major and minor Ticks'
                 ' Minor ticks span 0.90 to 0.95 of the radii. Main ticks below start at 0.85 and
                 ' use a 3 px pen.
                 PP3.X = PP2.X - 0.9 * xw * Math.Cos(Math.PI * ix / 100)
@@ -531,7 +539,7 @@ Partial Public Class DynoMonitor
                 PP4.Y = PP2.Y - 0.72 * yw * Math.Sin(Math.PI * ix / 100)
                 gr.DrawLine(Pens.Black, PP3, PP4)
             Next
-            For ix = 0 To 100 Step 100 / (anaMajTix(g1CH))  'Main Ticks'
+            For ix = 0 To 100 + 50 / anaMajTix(g1CH) Step 100 / (anaMajTix(g1CH))  'Main Ticks'
                 Dim dy As Integer
                 ' ix is a Single stepped by a fraction, so its last value may not land exactly on
                 ' 100; testing > 99.5 still catches the full-scale end. Both end labels are raised
@@ -546,7 +554,7 @@ Partial Public Class DynoMonitor
                 ' The width is measured on Str text, which carries a leading space for positive
                 ' numbers, while the drawn text uses the anadec format, so the centering offset
                 ' below is approximate.
-                strw = gr.MeasureString(Str(ix * anamax(g1CH) / 100), New Font("Arial", 20, FontStyle.Bold)).Width
+                strw = gr.MeasureString(Str(ix * anamax(g1CH) / 100), lblFont).Width
                 ' The label is pulled left by a tenth of xw plus about a quarter (0.92 × 0.28 ≈
                 ' 0.26) of its measured width.
                 PP4.X = PP2.X - 0.78 * xw * Math.Cos(Math.PI * ix / 100) - 0.1 * xw - strw * 0.92 * 0.28
@@ -555,9 +563,10 @@ Partial Public Class DynoMonitor
                 ' Int(160000.5) / 100 = 1600.
                 nx = Int(ix * anamax(g1CH) + 0.5) / 100
                 mystr = nx.ToString(anadec(g1CH))
-                gr.DrawString(mystr, New Font("Arial", 20, FontStyle.Bold), New SolidBrush(Color.Black), PP4)
+                gr.DrawString(mystr, lblFont, lblBrush, PP4)
             Next
         End Using
+        blkpen.Dispose()
     End Sub
 
     Private Sub Gage2_Ticks()                   'Main and semimajor ticks'
@@ -577,6 +586,7 @@ Partial Public Class DynoMonitor
 
         PP2.X = xw
         PP2.Y = yw * 0.77
+        Dim oldFace As Image = Gage2.Image
         Select Case cgage
             Case 0 : Gage2.Image = My.Resources.Resources.Gage_2
             Case 1 : Gage2.Image = My.Resources.Resources.Gage_2b
@@ -584,35 +594,36 @@ Partial Public Class DynoMonitor
             Case 3 : Gage2.Image = My.Resources.Resources.Gage_2r
             Case 4 : Gage2.Image = My.Resources.Resources.Gage_2y
         End Select
+        If oldFace IsNot Gage2.Image Then oldFace.Dispose()
 
-        Using gr As Graphics = Graphics.FromImage(Gage2.Image)
-            For ix = 0 To 100 Step 100 / (anaMajTix(g2CH) * anaMinTix(g2CH))  'Major and minor Ticks'
+        Using gr As Graphics = Graphics.FromImage(Gage2.Image), lblFont As New Font("Arial", 20, FontStyle.Bold), lblBrush As New SolidBrush(Color.Black)
+            For ix = 0 To 100 + 50 / (anaMajTix(g2CH) * anaMinTix(g2CH)) Step 100 / (anaMajTix(g2CH) * anaMinTix(g2CH))  'Major and minor Ticks'
                 PP3.X = PP2.X - 0.9 * xw * Math.Cos(Math.PI * ix / 100)
                 PP3.Y = PP2.Y - 0.67 * yw * Math.Sin(Math.PI * ix / 100)
                 PP4.X = PP2.X - 0.95 * xw * Math.Cos(Math.PI * ix / 100)
                 PP4.Y = PP2.Y - 0.72 * yw * Math.Sin(Math.PI * ix / 100)
                 gr.DrawLine(Pens.Black, PP3, PP4)
             Next
-            For ix = 0 To 100 Step 100 / (anaMajTix(g2CH))  'Main Ticks'
+            For ix = 0 To 100 + 50 / anaMajTix(g2CH) Step 100 / (anaMajTix(g2CH))  'Main Ticks'
                 Dim dy As Integer
-                ' The full-scale label is lifted only when the accumulated Single ix equals 100
-                ' exactly.
-                If ix = 0 Or ix = 100 Then dy = yw * 0.07 Else dy = 0
+                ' As in Gage1_Ticks, the accumulated Single ix may land just off 100.
+                If ix = 0 Or ix > 99.5 Then dy = yw * 0.07 Else dy = 0
                 PP3.X = PP2.X - 0.85 * xw * Math.Cos(Math.PI * ix / 100)
                 PP3.Y = PP2.Y - 0.62 * yw * Math.Sin(Math.PI * ix / 100)
                 PP4.X = PP2.X - 0.95 * xw * Math.Cos(Math.PI * ix / 100)
                 PP4.Y = PP2.Y - 0.72 * yw * Math.Sin(Math.PI * ix / 100)
                 gr.DrawLine(blkpen, PP3, PP4)
                 Dim mystr As String, strw As Integer
-                strw = gr.MeasureString(Str(ix * anamax(g2CH) / 100), New Font("Arial", 20, FontStyle.Bold)).Width
+                strw = gr.MeasureString(Str(ix * anamax(g2CH) / 100), lblFont).Width
                 PP4.X = PP2.X - 0.78 * xw * Math.Cos(Math.PI * ix / 100) - 0.1 * xw - strw * 0.92 * 0.28
                 PP4.Y = PP2.Y - 0.63 * yw * Math.Sin(Math.PI * ix / 100) - dy
                 ' Unlike Gage1_Ticks, the value is formatted without first rounding to hundredths.
                 mystr = (ix * anamax(g2CH) / 100).ToString(anadec(g2CH))
-                gr.DrawString(mystr, New Font("Arial", 20, FontStyle.Bold), New SolidBrush(Color.Black), PP4)
+                gr.DrawString(mystr, lblFont, lblBrush, PP4)
 
             Next
         End Using
+        blkpen.Dispose()
     End Sub
 
 End Class

@@ -31,6 +31,7 @@ Partial Public Class DynoMonitor
         ' 287 after rounding to Integer.
         gagecenter.Y = 0.77 * gageheight
 
+        Dim oldFace As Image = Gage3.Image
         Select Case cgage
             Case 0
                 Gage3.Image = My.Resources.Gage_2
@@ -43,12 +44,13 @@ Partial Public Class DynoMonitor
             Case 4
                 Gage3.Image = My.Resources.Gage_2y
         End Select
+        If oldFace IsNot Gage3.Image Then oldFace.Dispose()
 
         ' Reloading the face from resources first clears earlier ticks; a cgage outside 0 to 4
         ' keeps the previous image and draws over it.
-        Using g As Graphics = Graphics.FromImage(Gage3.Image)
+        Using g As Graphics = Graphics.FromImage(Gage3.Image), lblFont As New Font("Arial", 20, FontStyle.Bold), lblBrush As New SolidBrush(Color.Black)
             'Minor Ticks
-            For ix = 0 To 100 Step 100 / (anaMajTix(g3CH) * anaMinTix(g3CH))
+            For ix = 0 To 100 + 50 / (anaMajTix(g3CH) * anaMinTix(g3CH)) Step 100 / (anaMajTix(g3CH) * anaMinTix(g3CH))
                 ' ix 0 to 100 sweeps 180 degrees left to right over the top; unequal width and
                 ' height factors make the arc elliptical.
                 cPoint.X = gagecenter.X - 0.9 * gagewidth * Math.Cos((3.141592653589793) * ix / 100)
@@ -60,10 +62,10 @@ Partial Public Class DynoMonitor
 
             Next
 
-            For ix = 0 To 100 Step 100 / anaMajTix(g3CH)
+            For ix = 0 To 100 + 50 / anaMajTix(g3CH) Step 100 / anaMajTix(g3CH)
 
                 ' Only the end labels are lifted, by 0.07*373 = 26 px.
-                If ix = 0 Or ix = 100 Then
+                If ix = 0 Or ix > 99.5 Then
                     FontSize = CInt(0.07 * gageheight)
                 Else
                     FontSize = 0
@@ -75,15 +77,16 @@ Partial Public Class DynoMonitor
                 MajTLoc.Y = gagecenter.Y - 0.72 * gageheight * Math.Sin((3.141592653589793) * ix / 100)
                 g.DrawLine(MajTix, cPoint, MajTLoc)
 
-                lblsize = CInt(g.MeasureString(Str(ix * anamax(g3CH) / 100), New System.Drawing.Font("Arial", 20, FontStyle.Bold)).Width)
+                lblsize = CInt(g.MeasureString(Str(ix * anamax(g3CH) / 100), lblFont).Width)
                 ' Shifts the label left by 0.1*279 = 28 px plus about a quarter of its width.
                 MajTLocI.X = gagecenter.X - 0.78 * gagewidth * Math.Cos((3.141592653589793) * ix / 100) - 0.1 * gagewidth - lblsize * 0.92 * 0.28
                 MajTLocI.Y = gagecenter.Y - 0.63 * gageheight * Math.Sin((3.141592653589793) * ix / 100) - FontSize
 
-                g.DrawString((ix * anamax(g3CH) / 100).ToString(anadec(g3CH)), New System.Drawing.Font("Arial", 20, FontStyle.Bold), New System.Drawing.SolidBrush(System.Drawing.Color.Black), MajTLocI)
+                g.DrawString((ix * anamax(g3CH) / 100).ToString(anadec(g3CH)), lblFont, lblBrush, MajTLocI)
             Next
 
         End Using
+        MajTix.Dispose()
 
     End Sub
 

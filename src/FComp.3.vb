@@ -60,10 +60,13 @@ Partial Public Class FComp
         printp = Me.Bounds.Location
         printg = Graphics.FromImage(printb)
         printg.CopyFromScreen(printp.X + 12, printp.Y + 24, 0, 0, printb.Size)
+        printg.Dispose()
         Dim myPrintDialog As New PrintDialog()
         ' Scaled to 88% for the landscape page, so 988x676 becomes 869x595. PrintPage reads
         ' prtfoto, so it must be set before Print.
+        If prtfoto IsNot Nothing Then prtfoto.Dispose()
         prtfoto = New Bitmap(printb, CInt(printb.Width * 0.88), CInt(printb.Height * 0.88))
+        printb.Dispose()
         prntDoc.DefaultPageSettings.Landscape = True
         myPrintDialog.Document = prntDoc
         Dim result As DialogResult = myPrintDialog.ShowDialog()

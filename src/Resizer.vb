@@ -90,10 +90,11 @@ Public Class Resizer
                                 If ctl.Name <> "LUG1" Then
 
 
-                                    ' Uses the ratios from the last Gage2 or Gage3 visit; a label
-                                    ' walked before its gauge gets the previous pass's values.
-                                    ctl.Top = Int(ctl.Top * DynoMonitor.g1ratioH)
-                                    ctl.Left = Int(ctl.Left * DynoMonitor.g1ratioW)
+                                    ' The position comes from the fractions of the gauge that
+                                    ' were recorded at the start; the font uses the ratios from
+                                    ' the last Gage2 or Gage3 visit.
+                                    ctl.Top = Int(parentHeight * ctlInf.topOffsetPercent)
+                                    ctl.Left = Int(parentWidth * ctlInf.leftOffsetPercent)
                                     ctl.Font = New Font(tmpF.FontFamily, ctlInf.originalFontSize * (DynoMonitor.g1ratioW + DynoMonitor.g1ratioH) / 2.0!, tmpF.Style)
                                 End If
                             Else

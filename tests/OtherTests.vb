@@ -174,7 +174,7 @@ Public Class OtherTests
     <Fact>
     Public Sub ResizingTheWindowRescalesGaugesAndFonts()
         Dim d = Live()
-        Dim before = UI(Function() New Object() {d.Gage1.Width, d.TBG1.Font.Size, d.Width, d.Height})
+        Dim before = UI(Function() New Object() {d.Gage1.Width, d.TBG1.Font.Size, d.Width, d.Height, d.LUG2.Location})
         UI(Sub() d.Size = New Size(CInt(before(2)) * 3 \ 2, CInt(before(3)) * 3 \ 2))
         UI(Sub()
                Assert.InRange(d.Gage1.Width, CInt(before(0)) * 1.3, CInt(before(0)) * 1.7)
@@ -183,6 +183,8 @@ Public Class OtherTests
                d.Size = New Size(CInt(before(2)), CInt(before(3)))
            End Sub)
         Assert.Equal(CInt(before(0)), UI(Function() d.Gage1.Width))
+        ' A gauge label goes back to its place on the gauge.
+        Assert.Equal(before(4), UI(Function() CObj(d.LUG2.Location)))
     End Sub
 
 End Class
