@@ -100,7 +100,7 @@ Partial Public Class DynoMonitor
                 RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)
                 SAEtemp = Val(Mid(RXtxt, 1, InStr(RXtxt, " ")))
                 RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)
-                SAErh = Val(Mid(RXtxt, 1, InStr(RXtxt, " ")))
+                SAErh = Val(Mid(RXtxt, 1, InStr(RXtxt & " ", " ")))
 
             End If
 
@@ -284,7 +284,7 @@ Partial Public Class DynoMonitor
             If Cals.Visible Then
                 ' Channels are 1-based, and the list index is 0-based.
                 j = Cals.ChaName.SelectedIndex + 1
-                Cals.LCurr.Text = "VALUE: " & (analog(j) * Val(Cals.t4.Text) / anafact(j) - anaofs(j) + Val(Cals.t3.Text)).ToString(anadec(j))
+                Cals.LCurr.Text = "VALUE: " & ((analog(j) - anaofs(j)) * Val(Cals.t4.Text) / anafact(j) + Val(Cals.t3.Text)).ToString(anadec(j))
                 ' Shows the raw SAE factor as a percentage regardless of range or SAEcomp.
                 ' Example: 1.070 shows as 107 %.
                 Cals.LSAECF.Text = Str(Int((1.176 * (99.0R / SAEpress * ((SAEtemp + 273) / 298.0R) ^ 0.5) - 0.176) * 1000) / 10) & " %"

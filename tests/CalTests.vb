@@ -55,6 +55,13 @@ Public Class CalTests
 
         OpenCals(d)
         UI(Sub()
+               c.ChaName.SelectedIndex = 9
+               c.t4.Text = "6"
+           End Sub)
+        ' AFR (A1) reads 14.0 at a factor of 3 and an offset of 8; twice the factor gives 20.0.
+        Assert.True(WaitFor(Function() c.LCurr.Text = "VALUE: 20.0"), c.LCurr.Text)
+        UI(Sub() c.t4.Text = "3")
+        UI(Sub()
                c.ChaName.SelectedIndex = 5
                c.t1.Text = "Engine Torq"
                c.t6.Text = "50"

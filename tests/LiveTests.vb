@@ -3,8 +3,8 @@ Public Class LiveTests
     <Fact>
     Public Sub FramesBecomeChannelValuesDisplaysAndPower()
         Dim d = Live()
-        Control("throttle=40", "a1=2.0")
-        Assert.True(WaitFor(Function() Analog(1) > 500, 30))
+        Control("throttle=40", "a1=2.0", "rh=63")
+        Assert.True(WaitFor(Function() Analog(1) > 500 AndAlso d.TextBox1.Text.EndsWith(" 63"), 30))
         UI(Sub()
                Assert.StartsWith("Z", d.TextBox1.Text)
                Assert.Equal(Color.LightGreen, d.ComBut.BackColor)
@@ -24,6 +24,12 @@ Public Class LiveTests
                Next
                offset(1) = was
                Assert.Equal(0.0F, CSng(Member("acell")))
+               ' Humidity is the frame's last field, with no space after it.
+               SetMember("SAEauto", True)
+               SetMember("RXtxt", d.TextBox1.Text)
+               CallOn("Display")
+               SetMember("SAEauto", False)
+               Assert.Equal(63.0, CDbl(Member("SAErh")))
            End Sub)
         Control("throttle=0")
     End Sub
