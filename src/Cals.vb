@@ -30,10 +30,10 @@ Public Class Cals
         RaiseEvent EIchanged()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAF.Click
+    Private Sub ButAF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAF.Click
         RaiseEvent autofrict()
     End Sub
-    Private Sub Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Cals_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is cancelled and the form is only hidden, so the same instance and its entered
         ' values survive for the next showing.
         e.Cancel = True
@@ -48,14 +48,14 @@ Public Class Cals
         RaiseEvent Calcode()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButColSkin.Click
+    Private Sub ButColSkin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButColSkin.Click
         DynoMonitor.Cskin = DynoMonitor.Cskin + 1
         ' The index cycles 0 to 4 and then wraps back to 0.
         If DynoMonitor.Cskin = 5 Then DynoMonitor.Cskin = 0
         ButColSkin.BackColor = DynoMonitor.ColSkin(DynoMonitor.Cskin)
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButColGage.Click
+    Private Sub ButColGage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButColGage.Click
         DynoMonitor.cgage = DynoMonitor.cgage + 1
         ' This uses the same 0 to 4 cycle as the skin colour.
         If DynoMonitor.cgage = 5 Then DynoMonitor.cgage = 0

@@ -333,7 +333,7 @@ Partial Public Class DynoMonitor
         powmax = 0
     End Sub
 
-    Private Sub TBPowMax_TextChanged(sender As System.Object, e As System.EventArgs) Handles TBPowMax.Click
+    Private Sub TBPowMax_Click(sender As System.Object, e As System.EventArgs) Handles TBPowMax.Click
         powmax = 0
     End Sub
 
@@ -370,7 +370,7 @@ Partial Public Class DynoMonitor
     ''' This button toggles the load. Turning it off remembers the mode and its text, sends "M0",
     ''' and unchecks every mode. Turning it on restores them.
     ''' </summary>
-    Private Sub Button1_Click_4(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         If Not loadon Then
             loadon = True
@@ -414,7 +414,7 @@ Partial Public Class DynoMonitor
         Console.WriteLine("OFF  I said M0!")
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles ButOBD.Click
+    Private Sub ButOBD_Click(sender As System.Object, e As System.EventArgs) Handles ButOBD.Click
         ' The same button opens the OBD form and, when pressed again, hides it and reads its
         ' fields back into the settings.
         If FOBD.Visible Then

@@ -191,25 +191,25 @@ Partial Public Class DynoMonitor
                 newtix3 = True
         End Select
     End Sub
-    Private Sub TBD1_Chang(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD1.Click
+    Private Sub TBD1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD1.Click
         dispCH = d1CH
         disprb(dispCH).Checked = True
         dispsel.Litem.Text = "Display 1"
         DispSelAuf()
     End Sub
-    Private Sub TBD2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD2.Click
+    Private Sub TBD2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD2.Click
         dispCH = d2CH
         disprb(dispCH).Checked = True
         dispsel.Litem.Text = "Display 2"
         DispSelAuf()
     End Sub
-    Private Sub TBD3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD3.Click
+    Private Sub TBD3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD3.Click
         dispCH = d3CH
         disprb(dispCH).Checked = True
         dispsel.Litem.Text = "Display 3"
         DispSelAuf()
     End Sub
-    Private Sub TBD4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD4.Click
+    Private Sub TBD4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBD4.Click
         dispCH = d4CH
         disprb(dispCH).Checked = True
         dispsel.Litem.Text = "Display 4"
@@ -280,7 +280,7 @@ Partial Public Class DynoMonitor
             End If
         End With
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButGraf.Click
+    Private Sub ButGraf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButGraf.Click
         If fcomp.Visible = True Then Exit Sub
         fcomp.Lrun1.Text = run
         fcomp.LID.Text = runfile
@@ -291,7 +291,7 @@ Partial Public Class DynoMonitor
         fcomp.LLM22.Text = "-"
         fcomp.Show()
     End Sub
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TogRPM.Click
+    Private Sub TogRPM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TogRPM.Click
         ' The toggle cycles DYNO to ENGINE and back, and CALC returns to DYNO. In ENGINE view, rpm
         ' values are scaled by gr. For example, 1000 * 3 = 3000.
         Select Case TogRPM.Text
@@ -344,7 +344,7 @@ Partial Public Class DynoMonitor
     ''' <summary>
     ''' This handles MouseDown rather than Click, so it can tell the right button from the others.
     ''' </summary>
-    Private Sub ButRun_Click(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles ButRun.MouseDown
+    Private Sub ButRun_MouseDown(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles ButRun.MouseDown
         Dim ans As String
         Console.WriteLine("Click: " & Str(e.Button))
 

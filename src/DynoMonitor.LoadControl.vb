@@ -13,7 +13,7 @@ Partial Public Class DynoMonitor
 
     '********************* DYNAMOMETER MODULE *****************
 
-    Private Sub TB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTarg.LostFocus
+    Private Sub TBTarg_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTarg.LostFocus
 
         Select Case loadmode
 
@@ -242,7 +242,7 @@ Partial Public Class DynoMonitor
         End Select
     End Sub
 
-    Private Sub TBrpm1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tbrpm1.LostFocus
+    Private Sub Tbrpm1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tbrpm1.LostFocus
         If Tbrpm1.Text = "" Then Tbrpm1.Text = "0"
         If Val(Tbrpm1.Text) < 0 Then Tbrpm1.Text = "0"
         If Val(Tbrpm1.Text) > RPMDynoMax * dgr Then Tbrpm1.Text = (RPMDynoMax * dgr).ToString("F0")
@@ -250,14 +250,14 @@ Partial Public Class DynoMonitor
         rpm1 = Int(Val(Tbrpm1.Text) / dgr)
     End Sub
 
-    Private Sub TBrpm2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBRPM2.LostFocus
+    Private Sub TBRPM2_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBRPM2.LostFocus
         If TBRPM2.Text = "" Then TBRPM2.Text = "0"
         If Val(TBRPM2.Text) < 0 Then TBRPM2.Text = "0"
         If Val(TBRPM2.Text) > RPMDynoMax * dgr Then TBRPM2.Text = (RPMDynoMax * dgr).ToString("F0")
         rpm2 = Int(Val(TBRPM2.Text) / dgr)
     End Sub
 
-    Private Sub TBload1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBLoad1.LostFocus
+    Private Sub TBLoad1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBLoad1.LostFocus
         If TBLoad1.Text = "" Then TBLoad1.Text = "0"
         If Val(TBLoad1.Text) < 0 Then TBLoad1.Text = "0"
         ' Over 100 resets to 0, the same as the manual load target.
@@ -265,7 +265,7 @@ Partial Public Class DynoMonitor
         load1 = Val(TBLoad1.Text)
     End Sub
 
-    Private Sub TBload2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBLoad2.LostFocus
+    Private Sub TBLoad2_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBLoad2.LostFocus
         If TBLoad2.Text = "" Then TBLoad2.Text = "0"
         If Val(TBLoad2.Text) < 0 Then TBLoad2.Text = "0"
         If Val(TBLoad2.Text) > 100 Then TBLoad2.Text = "0"
@@ -313,7 +313,7 @@ Partial Public Class DynoMonitor
 
     End Sub
 
-    Private Sub TBAcel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBAcel.LostFocus
+    Private Sub TBAcel_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBAcel.LostFocus
         If TBAcel.Text = "" Then TBAcel.Text = "15"
         PullDur = Val(TBAcel.Text)
     End Sub
@@ -349,7 +349,7 @@ Partial Public Class DynoMonitor
         End If
     End Sub
 
-    Private Sub Form1_Resize_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub DynoMonitor_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Gauge sizes are read before ResizeAllControls runs, so these hold the sizes from before
         ' the resize.
         XSG3 = Gage3.Width

@@ -233,7 +233,7 @@ Partial Public Class DynoMonitor
  End Sub
 
 
- Private Sub ClseFOBD() Handles FOBD.OBDFoff
+ Private Sub SaveFOBD() Handles FOBD.OBDFoff
   OBDportnum = Val(FOBD.TBport.Text)
   OBDbr = Val(FOBD.TBBaud.Text)
   OBDinit = FOBD.TBInit.Text
@@ -297,7 +297,7 @@ Partial Public Class DynoMonitor
          ButDN_Click(Nothing, Nothing)
         Case 4, 5
          TBLoad1.Text = Val(TBLoad1.Text) - 0.5
-         TBload1_TextChanged(Nothing, Nothing)
+         TBLoad1_LostFocus(Nothing, Nothing)
        End Select
       End If
       remoff = False
@@ -311,7 +311,7 @@ Partial Public Class DynoMonitor
          ButUP_Click(Nothing, Nothing)
         Case 4, 5
          TBLoad1.Text = Val(TBLoad1.Text) + 0.5
-         TBload1_TextChanged(Nothing, Nothing)
+         TBLoad1_LostFocus(Nothing, Nothing)
        End Select
       End If
       remoff = False

@@ -275,7 +275,7 @@ Partial Public Class DynoMonitor
         tareclick = time
         If COMport.IsOpen Then COMport.Write("Z")
     End Sub
-    Private Sub ButEx_Click_1(sender As Object, e As EventArgs) Handles ButEx.Click
+    Private Sub ButEx_Click(sender As Object, e As EventArgs) Handles ButEx.Click
 
         ' The dyno type is read from the text box before saving so the Type line carries any edit.
         dynotype = TBDynoType.Text
@@ -289,7 +289,7 @@ Partial Public Class DynoMonitor
         Thread.Sleep(20)
         End
     End Sub
-    Private Sub Closing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub DynoMonitor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'Saves current configuration 
 
         e.Cancel = True
@@ -316,7 +316,7 @@ Partial Public Class DynoMonitor
         End
 
     End Sub
-    Private Sub ButLog_Click_1(sender As Object, e As EventArgs) Handles ButLog.Click
+    Private Sub ButLog_Click(sender As Object, e As EventArgs) Handles ButLog.Click
         Dim saveFileDialog1 As New SaveFileDialog
         Dim result As DialogResult
 

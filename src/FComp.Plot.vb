@@ -49,7 +49,7 @@ Partial Public Class FComp
         DynoMonitor.GrAnaTarg = Val(GrafSet.TBAnaT.Text)
         GrafSet.Hide()
     End Sub
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles BtPrint.Click
+    Private Sub BtPrint_Click(sender As Object, e As EventArgs) Handles BtPrint.Click
 
         Dim printg As Graphics = Nothing
         Dim printb As Bitmap

@@ -5,7 +5,7 @@ Partial Public Class FComp
     ''' This runs every time the form is shown or hidden. All work is inside the Visible branch, so
     ''' hiding the form changes nothing.
     ''' </summary>
-    Public Sub MyForm_VisibleChanged(ByVal sender As Object, ByVal e As _
+    Public Sub FComp_VisibleChanged(ByVal sender As Object, ByVal e As _
        System.EventArgs) Handles Me.VisibleChanged
         ' Flags are reset on every show so each opening starts from a clean state. ready stays
         ' False until the charts are rebuilt and plotted.

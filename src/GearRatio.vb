@@ -40,7 +40,7 @@ Public Class GearRatio
             End If
         End If
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSet.Click
+    Private Sub ButSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSet.Click
         ' Raised to 1 so the divisions below never divide by zero.
         If speed1 < 1 Then
             speed1 = 1
@@ -78,7 +78,7 @@ Public Class GearRatio
     End Sub
 
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButExit.Click
+    Private Sub ButExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButExit.Click
         Me.Hide()
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public Class GrafSet
     ''' <summary>
     ''' Button captions start as "TOP" and show the real state only after the first click.
     ''' </summary>
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Bgraf.Click
+    Private Sub Bgraf_Click(sender As System.Object, e As System.EventArgs) Handles Bgraf.Click
         DynoMonitor.grafgrid = Not DynoMonitor.grafgrid
         If DynoMonitor.grafgrid Then
             Bgraf.Text = "FINE"
@@ -41,7 +41,7 @@ Public Class GrafSet
 
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles ButBS.Click
+    Private Sub ButBS_Click(sender As System.Object, e As System.EventArgs) Handles ButBS.Click
         DynoMonitor.bigsum = Not DynoMonitor.bigsum
         If DynoMonitor.bigsum Then
             ButBS.Text = "ON"
@@ -120,7 +120,7 @@ Public Class GrafSet
     ''' Steps through background colour indexes 0 to 4, wrapping after 4 back to 0, and previews the
     ''' chosen colour on the button.
     ''' </summary>
-    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs) Handles ButBaCol.Click
+    Private Sub ButBaCol_Click(sender As System.Object, e As System.EventArgs) Handles ButBaCol.Click
         DynoMonitor.GBaCol = DynoMonitor.GBaCol + 1
         If DynoMonitor.GBaCol >= 5 Then
             DynoMonitor.GBaCol = 0
@@ -130,9 +130,9 @@ Public Class GrafSet
     End Sub
     ''' <summary>
     ''' Closing is cancelled and the form only hidden, so this one instance and its control values
-    ''' survive to be shown again. The handler name says Load, but it handles FormClosing.
+    ''' survive to be shown again.
     ''' </summary>
-    Private Sub GrafSet_Load(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub GrafSet_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         e.Cancel = True
         Me.Hide()
 

@@ -1,5 +1,5 @@
 Public Class Ldunno
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCancel.Click
+    Private Sub ButCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCancel.Click
         Me.Hide()
     End Sub
     Public Event setSel()
