@@ -131,25 +131,25 @@ Partial Public Class DynoMonitor
         ContCal(50) = Int(Val(contcals.TBU2.Text) * 255 / 4.096)
         ContCal(51) = Int(Val(contcals.TBL2.Text) * 255 / 4.096)
 
-        Dim iz As Integer
+        Dim chksum As Integer
 
         ' The checksum is the sum of all other bytes 1..51. Index 43 is left out because it holds
         ' the checksum itself.
-        iz = 0
+        chksum = 0
         For i = 1 To 51
             ContCal(i) = Max(0, Min(255, ContCal(i)))
-            If i <> 43 Then iz += ContCal(i)
+            If i <> 43 Then chksum += ContCal(i)
         Next
         ' Bit 7 of byte 43 acts as the enable flag. When it is set, the low seven bits carry the
         ' sum mod 128. For example, a sum of 1000 gives 128 + 104 = 232. When it is clear, the
         ' byte is sent as 0.
         If ContCal(43) > 127 Then
-            ContCal(43) = 128 + (iz And 127)
+            ContCal(43) = 128 + (chksum And 127)
         Else ContCal(43) = 0
         End If
 
 
-        Dim pom As String
+        Dim answer As String
         For i = 1 To 51
             Tbytes(i) = ContCal(i)
             ' CCz counts zero bytes. More than 30 of the 51 triggers a confirmation before
@@ -161,11 +161,11 @@ Partial Public Class DynoMonitor
         Next
         If CCz > 30 Then
 
-            pom = InputBox("Calibrations appear to be INVALID (" & Str(CCz) & ") are Zero's. Continue to SAVE?", "Controller Values Check", "YES")
+            answer = InputBox("Calibrations appear to be INVALID (" & Str(CCz) & ") are Zero's. Continue to SAVE?", "Controller Values Check", "YES")
             ' Only "Y" or "YES" in any case continues. Cancel returns an empty string, so nothing
             ' is written.
-            pom = UCase(pom)
-            If (pom = "Y") Or (pom = "YES") Then
+            answer = UCase(answer)
+            If (answer = "Y") Or (answer = "YES") Then
                 ' Sends "v" first, then waits before the raw block, so the controller can switch
                 ' to receiving. The pause after the block gives it time to take all 52 bytes.
                 COMport.WriteLine("v")

@@ -468,7 +468,7 @@ Partial Public Class DynoMonitor
 
     Private Sub Gage1_Alarm(ByVal al As Integer)
 
-        Dim Opacity As Pen = New Pen(Color.FromArgb(110, 90, 90))
+        Dim greyPen As Pen = New Pen(Color.FromArgb(110, 90, 90))
         ' Drawing goes into Gage1.Image itself, so the mark lasts until Gage1_Ticks replaces the
         ' image. It shows once the control repaints.
         Using gr As Graphics = Graphics.FromImage(Gage1.Image)
@@ -476,25 +476,25 @@ Partial Public Class DynoMonitor
                 ' Rows 10 to 48 are filled from x = 345 + 2i to 547, a wedge starting at 365 on
                 ' the top row and 441 on the bottom, in image pixels. al = 1 paints it red; any
                 ' other value paints it over in grey (110, 90, 90).
-                If al = 1 Then gr.DrawLine(Pens.Red, 345 + i * 2, i, 547, i) Else gr.DrawLine(Opacity, 345 + i * 2, i, 547, i)
+                If al = 1 Then gr.DrawLine(Pens.Red, 345 + i * 2, i, 547, i) Else gr.DrawLine(greyPen, 345 + i * 2, i, 547, i)
             Next
         End Using
     End Sub
     Private Sub Gage2_Alarm(ByVal al As Integer)
 
-        Dim Opacity As Pen = New Pen(Color.FromArgb(110, 90, 90))
+        Dim greyPen As Pen = New Pen(Color.FromArgb(110, 90, 90))
         Using gr As Graphics = Graphics.FromImage(Gage2.Image)
             For i = 10 To 48
-                If al = 1 Then gr.DrawLine(Pens.Red, 345 + i * 2, i, 547, i) Else gr.DrawLine(Opacity, 345 + i * 2, i, 547, i)
+                If al = 1 Then gr.DrawLine(Pens.Red, 345 + i * 2, i, 547, i) Else gr.DrawLine(greyPen, 345 + i * 2, i, 547, i)
             Next
         End Using
     End Sub
     Private Sub Gage3_Alarm(ByVal al As Integer)
 
-        Dim Opacity As Pen = New Pen(Color.FromArgb(110, 90, 90))
+        Dim greyPen As Pen = New Pen(Color.FromArgb(110, 90, 90))
         Using gr As Graphics = Graphics.FromImage(Gage3.Image)
             For i = 10 To 48
-                If al = 1 Then gr.DrawLine(Pens.Red, 345 + i * 2, i, 547, i) Else gr.DrawLine(Opacity, 345 + i * 2, i, 547, i)
+                If al = 1 Then gr.DrawLine(Pens.Red, 345 + i * 2, i, 547, i) Else gr.DrawLine(greyPen, 345 + i * 2, i, 547, i)
             Next
         End Using
     End Sub

@@ -253,16 +253,16 @@ Partial Public Class DynoMonitor
     End Sub
     Private Sub ButRunFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRunFile.Click
         Dim SaveFileDialog1 As New SaveFileDialog
-        Dim DiaPP As DialogResult
+        Dim result As DialogResult
 
         With SaveFileDialog1
             .FileName = DataPath & "\" & VehID
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Enter Vehicle ID and File Location"
-            DiaPP = .ShowDialog()
+            result = .ShowDialog()
 
-            If DiaPP = System.Windows.Forms.DialogResult.OK Then
+            If result = System.Windows.Forms.DialogResult.OK Then
                 ' Data
                 rundatafile = SaveFileDialog1.FileName
                 If SaveFileDialog1.FileName = "" Then SaveFileDialog1.FileName = "PullData."
@@ -438,7 +438,7 @@ Partial Public Class DynoMonitor
         Dim Nbyte As Integer
         Dim j As Integer
         Dim chksum As Integer
-        Dim star As Double
+        Dim decPlaces As Double
         Dim testbs As String
 
         For i = 1 To 100
@@ -482,10 +482,10 @@ Partial Public Class DynoMonitor
             ' CLoad Speed Calibration
             contcals.TextBox19.Text = Str(ContCal(30) + ContCal(31) * 256 + ContCal(32) * 65536 + ContCal(33) * 16777216)  'Speed constant
             ' RPM Speed Calibration
-            star = 8.0 * (ContCal(7) / 8.0 - Int(ContCal(7) / 8.0))       ' # of dec places: bits 0,1,2
-            ' star is ContCal(7) mod 8, the decimal-place count in bits 0 to 2. For example, 29
+            decPlaces = 8.0 * (ContCal(7) / 8.0 - Int(ContCal(7) / 8.0))       ' # of dec places: bits 0,1,2
+            ' decPlaces is ContCal(7) mod 8, the decimal-place count in bits 0 to 2. For example, 29
             ' gives 29/8 = 3.625, and 0.625*8 = 5 places.
-            contcals.TextBox17.Text = Str(star)
+            contcals.TextBox17.Text = Str(decPlaces)
             contcals.CBTS.Checked = False : contcals.CBPS.Checked = False
             ' Bit 3 (value 8) of the same byte sets CBTS and bit 4 (value 16) sets CBPS.
             If (ContCal(7) And 8) = 8 Then contcals.CBTS.Checked = True

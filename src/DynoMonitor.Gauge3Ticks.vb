@@ -11,7 +11,7 @@ Partial Public Class DynoMonitor
         Dim gageheight As Integer
         Dim MajTix As Pen
 
-        Dim FontSize As Integer
+        Dim dy As Integer
 
         Dim cPoint As Point
         Dim lblsize As Integer
@@ -66,9 +66,9 @@ Partial Public Class DynoMonitor
 
                 ' Only the end labels are lifted, by 0.07*373 = 26 px.
                 If ix = 0 Or ix > 99.5 Then
-                    FontSize = CInt(0.07 * gageheight)
+                    dy = CInt(0.07 * gageheight)
                 Else
-                    FontSize = 0
+                    dy = 0
                 End If
 
                 cPoint.X = gagecenter.X - 0.85 * gagewidth * Math.Cos((3.141592653589793) * ix / 100)
@@ -80,7 +80,7 @@ Partial Public Class DynoMonitor
                 lblsize = CInt(g.MeasureString(Str(ix * anamax(g3CH) / 100), lblFont).Width)
                 ' Shifts the label left by 0.1*279 = 28 px plus about a quarter of its width.
                 MajTLocI.X = gagecenter.X - 0.78 * gagewidth * Math.Cos((3.141592653589793) * ix / 100) - 0.1 * gagewidth - lblsize * 0.92 * 0.28
-                MajTLocI.Y = gagecenter.Y - 0.63 * gageheight * Math.Sin((3.141592653589793) * ix / 100) - FontSize
+                MajTLocI.Y = gagecenter.Y - 0.63 * gageheight * Math.Sin((3.141592653589793) * ix / 100) - dy
 
                 g.DrawString((ix * anamax(g3CH) / 100).ToString(anadec(g3CH)), lblFont, lblBrush, MajTLocI)
             Next

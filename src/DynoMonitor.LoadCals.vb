@@ -15,8 +15,8 @@ Partial Public Class DynoMonitor
     Private Sub loadcals()
         Dim tempsln As String
         Dim tempsval As String
-        Dim Fndex As Integer
-        Fndex = 0
+        Dim linesRead As Integer
+        linesRead = 0
         ' Channel and spare counters restart at zero so each load fills the arrays from index 1.
         chan = 0
         sparecnt = 0
@@ -29,9 +29,9 @@ Partial Public Class DynoMonitor
             Using CalStream As New StreamReader(CalFile)
                 ' The first line is skipped and never parsed as a setting.
                 dummy = CalStream.ReadLine
-                ' Fndex counts lines read, including the skipped first line, and is shown in the
+                ' linesRead counts lines read, including the skipped first line, and is shown in the
                 ' error prompt below.
-                Fndex = 1
+                linesRead = 1
                 Do
                     ' Running out of lines counts as END, so a file without an end marker still
                     ' stops the loop.
@@ -55,7 +55,7 @@ Partial Public Class DynoMonitor
                         ' this length -1, which throws and lands in the Catch.
                         s = Mid(s, 1, InStr(s, ",") - 1)
                         s = s.ToLower
-                        Fndex = Fndex + 1
+                        linesRead = linesRead + 1
                         Select Case s
                             Case "ver"
                                 ' Val reads only the leading number, so "2.5," gives 2.5 and
@@ -350,7 +350,7 @@ Partial Public Class DynoMonitor
             Else
                 ' Values read before the failure stay in place. Only an answer starting with Y or
                 ' y keeps them. A blank or cancelled answer loads Defaults.
-                tempstr = InputBox("Had trouble after reading " & Str(Fndex) & " lines from: " & CalFile & Chr(13) & "This may be because of a recent software update." & Chr(13) & "Continue using current values?", "Calibration File Problem", "Yes")
+                tempstr = InputBox("Had trouble after reading " & Str(linesRead) & " lines from: " & CalFile & Chr(13) & "This may be because of a recent software update." & Chr(13) & "Continue using current values?", "Calibration File Problem", "Yes")
                 If tempstr <> "" Then tempstr = Mid(tempstr, 1, 1)
                 If tempstr <> "Y" And tempstr <> "y" Then
                     Call Defaults()

@@ -56,10 +56,10 @@ Partial Public Class DynoMonitor
     For Each device As ManagementObject In query.Get()
      tempstr = device("Name")
      If tempstr.Contains("COM") AndAlso tempstr.Contains("USB Serial Port") Then
-      Dim splitChars As New Regex("COM(\d+)")
+      Dim regex As New Regex("COM(\d+)")
       ' Keeps only the port number of a name like "USB Serial Port (COM3)", leaving "3" as a
       ' suggested port.
-      tempstr = splitChars.Match(tempstr).Groups(1).Value
+      tempstr = regex.Match(tempstr).Groups(1).Value
       compt = Val(tempstr)
       tempstr2 = tempstr2 & tempstr & ", "
      End If
@@ -159,8 +159,8 @@ Partial Public Class DynoMonitor
        ' match at position j is skipped without advancing j or k.
        If OBDchon(i) Then
         If ss(j) = OBDcmd(i) Then
-         Dim MMMM As Integer
-         MMMM = j
+         Dim pidAt As Integer
+         pidAt = j
          If OBDBytes(i) = 1 Then
           B(j) = CInt("&H" & ss(k))
           k = k + 2
@@ -170,33 +170,33 @@ Partial Public Class DynoMonitor
           k = k + 3
           j = j + 3
          End If
-         Select Case ss(MMMM)
+         Select Case ss(pidAt)
           Case "04" 'engine load %
-           analog(16) = B(MMMM) / 2.55
+           analog(16) = B(pidAt) / 2.55
           Case "05" 'engine temp C
-           analog(17) = B(MMMM) - 40
+           analog(17) = B(pidAt) - 40
           Case "0B" 'manifold pressure kPa
-           analog(18) = B(MMMM)
+           analog(18) = B(pidAt)
           Case "0C" 'engine rpm /min
-           analog(19) = B(MMMM) / 4
+           analog(19) = B(pidAt) / 4
           Case "0D" 'speed km/h
-           analog(20) = B(MMMM)
+           analog(20) = B(pidAt)
           Case "0E" 'Ignition timing advance °
-           analog(21) = B(MMMM) / 2 - 64
+           analog(21) = B(pidAt) / 2 - 64
           Case "0F" 'Intake Air Temperature C
-           analog(22) = B(MMMM) - 40
+           analog(22) = B(pidAt) - 40
           Case "10" 'Air Flow Rate g/sec
-           analog(23) = B(MMMM) / 100 'MAF air flow rate (MAF sensor)
+           analog(23) = B(pidAt) / 100 'MAF air flow rate (MAF sensor)
           Case "11" 'throttle position %
-           analog(24) = B(MMMM) / 2.55
+           analog(24) = B(pidAt) / 2.55
           Case "14" 'O2 i VOLT Short term fuel bank 1 %
-           analog(25) = (Int(B(MMMM) / 256)) / 200
+           analog(25) = (Int(B(pidAt) / 256)) / 200
           Case "15" 'O2 i VOLT Short term fuel bank 2 %
-           analog(26) = Int(B(MMMM) / 256) / 200
+           analog(26) = Int(B(pidAt) / 256) / 200
           Case "22" 'Fuel line press kPa
-           analog(27) = 0.079 * B(MMMM)
+           analog(27) = 0.079 * B(pidAt)
           Case Else
-           Console.WriteLine("Blown Comand: " & ss(MMMM))
+           Console.WriteLine("Blown Comand: " & ss(pidAt))
          End Select
         End If
        End If

@@ -198,7 +198,7 @@ Partial Public Class DynoMonitor
     Private Sub ComBut_Click(sender As Object, e As EventArgs) Handles ComBut.Click
         'Changes com port for arduino. 
 
-        Dim comstr0 As Integer
+        Dim oldBR As Integer
         serports = ""
         For Each sp As String In My.Computer.Ports.SerialPortNames
             serports = serports & sp & ", "
@@ -208,8 +208,8 @@ Partial Public Class DynoMonitor
         If cpstr <> "" Then
             compt = Val(cpstr)
             comstr = "COM" & LTrim(Str(compt))
-            comstr0 = comBR
-            ' When a port was open, the suggested baud rate flips between 9600 and 115200. comstr0
+            oldBR = comBR
+            ' When a port was open, the suggested baud rate flips between 9600 and 115200. oldBR
             ' keeps the old rate for the prompt.
             If COMport.IsOpen Then
                 COMport.Close()
@@ -221,7 +221,7 @@ Partial Public Class DynoMonitor
             End If
             COMport.PortName = comstr
 
-            cpstr = InputBox("Baud Rate WAS: " & Str(comstr0) & vbCr & "Typically 9600 or 115200" & vbCr & "Enter Dyno Controller Com Baud Rate ", "", Str(comBR))
+            cpstr = InputBox("Baud Rate WAS: " & Str(oldBR) & vbCr & "Typically 9600 or 115200" & vbCr & "Enter Dyno Controller Com Baud Rate ", "", Str(comBR))
             If cpstr <> "" Then
                 comBR = Val(cpstr)
             End If

@@ -365,10 +365,10 @@ Partial Public Class DynoMonitor
             tempstr2 = ""
             Try
                 ' Only devices with no configuration error are listed.
-                Dim seraxmp As ManagementObjectSearcher = New ManagementObjectSearcher("root\cimv2", "SELECT * FROM Win32_PnPEntity WHERE ConfigManagerErrorCode = 0")
-                Dim process As ManagementObject
-                For Each process In seraxmp.Get()
-                    tempstr = process("Name")
+                Dim searcher As ManagementObjectSearcher = New ManagementObjectSearcher("root\cimv2", "SELECT * FROM Win32_PnPEntity WHERE ConfigManagerErrorCode = 0")
+                Dim device As ManagementObject
+                For Each device In searcher.Get()
+                    tempstr = device("Name")
                     If tempstr.Contains("COM") Then
                         If tempstr.Contains("Prolific") Then
 
@@ -387,7 +387,7 @@ Partial Public Class DynoMonitor
 
                 Next
 
-            Catch Eserax As Exception
+            Catch exSearch As Exception
                 MsgBox("Got an error while looking for serial com port." & vbCr _
                     & "Either you switched USB ports, or its just Windows, nothing to worry about.")
             End Try
