@@ -11,7 +11,6 @@ Partial Public Class DynoMonitor
     ''' </summary>
     Private Sub Z_SetCC() Handles contcals.SetCC
         Dim Tbytes(100) As Byte
-        Dim LTbytes(2) As Byte
         Dim ints As Integer
         CCz = 0
 

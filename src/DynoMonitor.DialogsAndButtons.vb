@@ -5,7 +5,7 @@ Partial Public Class DynoMonitor
         Cals.Hide()
         tagline = Cals.Tbtit.Text
         remote = Cals.CBRemote.Checked()
-        brekload = CSng(Val(Cals.TBBLoad.Text))
+        brekload = Val(Cals.TBBLoad.Text)
         brek2p = Cals.RB2PS.Checked()
         brekramp = Cals.CBRamp.Checked()
         brekstop = Cals.CBStart.Checked()
@@ -47,7 +47,7 @@ Partial Public Class DynoMonitor
 
         anafilt(i) = Val(tb(7).Text)
         ' The filter factor is capped at 0.999. Lower values pass through unchanged.
-        If (anafilt(i) > 0.999) Then anafilt(i) = CSng(0.999)
+        If (anafilt(i) > 0.999) Then anafilt(i) = 0.999
         anaMajTix(i) = Val(tb(8).Text)
         anaMinTix(i) = Val(tb(9).Text)
         anadec(i) = tb(10).Text
@@ -410,8 +410,8 @@ Partial Public Class DynoMonitor
         answer = MessageBox.Show("Zero Torque and Spin dyno up to high speed." + vbCr +
         "Remove power/clutch Motor/Engine and hit OK" + vbCr +
           "Or Cancel this window to exit.", "Auto Calibrate Friction", MessageBoxButtons.OKCancel)
-        ' OK returns 1. The run also needs channel 1 above 100, otherwise nothing changes.
-        If (answer = 1) And (analog(1) > 100) Then
+        ' The run also needs channel 1 above 100, otherwise nothing changes.
+        If (answer = DialogResult.OK) And (analog(1) > 100) Then
             CalBut.PerformClick()
             tempstr2 = tagline
             ' The current friction, filter and engine inertia values are kept in these copies
@@ -432,14 +432,10 @@ Partial Public Class DynoMonitor
         End If
     End Sub
     Private Sub Z_OpenContCals() Handles Cals.OpenCC
-        ' Holds bytes of the controller's calibration block. Indexes 1 to 100 are cleared first so
-        ' a short read leaves zeros rather than values from an earlier read.
-        Dim [CChar](100) As Byte
-        Dim Nbyte As Integer
-        Dim j As Integer
+        ' ContCal holds the bytes of the controller's calibration block. Indexes 1 to 100 are
+        ' cleared first so a short read leaves zeros rather than values from an earlier read.
         Dim chksum As Integer
         Dim decPlaces As Double
-        Dim testbs As String
 
         For i = 1 To 100
             ContCal(i) = 0

@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Management
 
-Imports TorqueCurves
 Imports System.Windows.Forms.DataVisualization.Charting
 
 Partial Public Class DynoMonitor
@@ -19,11 +18,11 @@ Partial Public Class DynoMonitor
         ' falls below it.
         If time < timeo Then timeo = timeo - 86400.0R
 
-        ' The screen refresh is throttled to scrnref seconds. refresh is cleared at the end of
+        ' The screen refresh is throttled to scrnref seconds. refreshDue is cleared at the end of
         ' this routine.
         If Math.Abs(time - scrnlast) >= scrnref Then
             scrnlast = time
-            refresh = True
+            refreshDue = True
         End If
 
         rt += 1
@@ -447,7 +446,7 @@ Partial Public Class DynoMonitor
                             pulldata(dic, dataindex, i + 1) = analog(i)
                         Next
 
-                        If (instagraf Or play) AndAlso refresh Then
+                        If (instagraf Or play) AndAlso refreshDue Then
                             fgraf.Chart1.Series(2 * dic - 2).Points.AddXY(analog(Xgraf - 1), analog(Y1Graf - 1))
                             fgraf.Chart1.Series(2 * dic - 1).Points.AddXY(analog(Xgraf - 1), analog(Y2graf - 1))
                             fgraf.Chart2.Series(dic - 1).Points.AddXY(analog(Xgraf - 1), analog(Y3graf - 1))
@@ -596,7 +595,7 @@ Partial Public Class DynoMonitor
                                     If InStr(rundatafile, ".") > 3 Then runfile = Mid(rundatafile, 1, InStr(rundatafile, ".") - 3)
                                     ' Closing handle 4 first lets FileOpen reuse it.
                                     FileClose(4)
-                                    FileOpen(4, rundatafile, OpenMode.Output) : PrintLine(4, "Northwind Test Systems Dyno Pull Version: " & ver & "    Opened: " & CStr(Now))
+                                    FileOpen(4, rundatafile, OpenMode.Output) : PrintLine(4, "Northwind Test Systems Dyno Pull Version: " & ver & "    Opened: " & Now)
                                     Print(4, "Pull Data File: " & rundatafile & ",   Run #: " & Str(run) & ",    Points: " & Str(dataindex) & ",    Time: " & timelaps.ToString("N2"))
                                     If SAEcomp Then Print(4, ",   SAE Comp: " & SAEcf.ToString("F3"))
                                     PrintLine(4, " ") : PrintLine(4, " ") : Print(4, "Time")
@@ -765,7 +764,7 @@ Partial Public Class DynoMonitor
         'Update the gage
         LGR.Text = gr
         'Update the gages and graphs one last time
-        If refresh Then
+        If refreshDue Then
             Gage1.Invalidate(True)
             Gage2.Invalidate(True)
             Gage3.Invalidate(True)
@@ -781,6 +780,6 @@ Partial Public Class DynoMonitor
         remoteCheck()
         autofrict()
         breaking()
-        refresh = False
+        refreshDue = False
     End Sub
 End Class

@@ -18,8 +18,8 @@ Partial Public Class DynoMonitor
         Dim MajTLoc As Point
         Dim MajTLocI As Point
 
-        gagewidth = CInt(Gage3.Width * 1.37)
-        gageheight = CInt(Gage3.Height * 2 * 1.37)
+        gagewidth = Gage3.Width * 1.37
+        gageheight = Gage3.Height * 2 * 1.37
 
         MajTix = New Pen(Brushes.Black, 3)
 
@@ -53,10 +53,10 @@ Partial Public Class DynoMonitor
             For ix = 0 To 100 + 50 / (anaMajTix(g3CH) * anaMinTix(g3CH)) Step 100 / (anaMajTix(g3CH) * anaMinTix(g3CH))
                 ' ix 0 to 100 sweeps 180 degrees left to right over the top; unequal width and
                 ' height factors make the arc elliptical.
-                cPoint.X = gagecenter.X - 0.9 * gagewidth * Math.Cos((3.141592653589793) * ix / 100)
-                cPoint.Y = gagecenter.Y - 0.67 * gageheight * Math.Sin((3.141592653589793) * ix / 100)
-                MajTLoc.X = gagecenter.X - 0.95 * gagewidth * Math.Cos((3.141592653589793) * ix / 100)
-                MajTLoc.Y = gagecenter.Y - 0.72 * gageheight * Math.Sin((3.141592653589793) * ix / 100)
+                cPoint.X = gagecenter.X - 0.9 * gagewidth * Math.Cos(Math.PI * ix / 100)
+                cPoint.Y = gagecenter.Y - 0.67 * gageheight * Math.Sin(Math.PI * ix / 100)
+                MajTLoc.X = gagecenter.X - 0.95 * gagewidth * Math.Cos(Math.PI * ix / 100)
+                MajTLoc.Y = gagecenter.Y - 0.72 * gageheight * Math.Sin(Math.PI * ix / 100)
 
                 g.DrawLine(Pens.Black, cPoint, MajTLoc)
 
@@ -66,21 +66,21 @@ Partial Public Class DynoMonitor
 
                 ' Only the end labels are lifted, by 0.07*373 = 26 px.
                 If ix = 0 Or ix > 99.5 Then
-                    dy = CInt(0.07 * gageheight)
+                    dy = 0.07 * gageheight
                 Else
                     dy = 0
                 End If
 
-                cPoint.X = gagecenter.X - 0.85 * gagewidth * Math.Cos((3.141592653589793) * ix / 100)
-                cPoint.Y = gagecenter.Y - 0.62 * gageheight * Math.Sin((3.141592653589793) * ix / 100)
-                MajTLoc.X = gagecenter.X - 0.95 * gagewidth * Math.Cos((3.141592653589793) * ix / 100)
-                MajTLoc.Y = gagecenter.Y - 0.72 * gageheight * Math.Sin((3.141592653589793) * ix / 100)
+                cPoint.X = gagecenter.X - 0.85 * gagewidth * Math.Cos(Math.PI * ix / 100)
+                cPoint.Y = gagecenter.Y - 0.62 * gageheight * Math.Sin(Math.PI * ix / 100)
+                MajTLoc.X = gagecenter.X - 0.95 * gagewidth * Math.Cos(Math.PI * ix / 100)
+                MajTLoc.Y = gagecenter.Y - 0.72 * gageheight * Math.Sin(Math.PI * ix / 100)
                 g.DrawLine(MajTix, cPoint, MajTLoc)
 
-                lblsize = CInt(g.MeasureString(Str(ix * anamax(g3CH) / 100), lblFont).Width)
+                lblsize = g.MeasureString(Str(ix * anamax(g3CH) / 100), lblFont).Width
                 ' Shifts the label left by 0.1*279 = 28 px plus about a quarter of its width.
-                MajTLocI.X = gagecenter.X - 0.78 * gagewidth * Math.Cos((3.141592653589793) * ix / 100) - 0.1 * gagewidth - lblsize * 0.92 * 0.28
-                MajTLocI.Y = gagecenter.Y - 0.63 * gageheight * Math.Sin((3.141592653589793) * ix / 100) - dy
+                MajTLocI.X = gagecenter.X - 0.78 * gagewidth * Math.Cos(Math.PI * ix / 100) - 0.1 * gagewidth - lblsize * 0.92 * 0.28
+                MajTLocI.Y = gagecenter.Y - 0.63 * gageheight * Math.Sin(Math.PI * ix / 100) - dy
 
                 g.DrawString((ix * anamax(g3CH) / 100).ToString(anadec(g3CH)), lblFont, lblBrush, MajTLocI)
             Next

@@ -1,9 +1,8 @@
-Imports System.io
+Imports System.IO
 Imports System.IO.Ports
 Imports System.Threading
 Imports System.Management
 Imports System.Text.RegularExpressions
-Imports DynoMonitor.FileIOMod
 
 Partial Public Class DynoMonitor
  Inherits System.Windows.Forms.Form
@@ -460,8 +459,8 @@ Partial Public Class DynoMonitor
     temp = MessageBox.Show("Previous: Offset = " & frictofft.ToString("n3") & "   Factor = " & frictfactt.ToString("n5") & "   QUAD = " & frictquadt.ToString("E3") & vbCr & _
                            "Current:  Offset = " & frictoff.ToString("n3") & "   Factor = " & frictfact.ToString("n5") & "   QUAD = " & FrictQuad.ToString("E3") & vbCr & _
                            "OK to Accept, Cancel to Reject", "Friction Auto Calibration Results", MessageBoxButtons.OKCancel)
-    ' A return of 2 is Cancel, which restores the values held before calibration.
-    If temp = 2 Then
+    ' Cancel restores the values held before calibration.
+    If temp = DialogResult.Cancel Then
      frictoff = frictofft
      frictfact = frictfactt
      FrictQuad = frictquadt

@@ -313,7 +313,7 @@ Partial Public Class DynoMonitor
 
     Private scrnref As Single
     Private scrnlast As Single
-    Private refresh As Boolean
+    Private refreshDue As Boolean
     Private brek2p As Boolean
     Private brekstop As Boolean
     Private brekramp As Boolean

@@ -70,7 +70,7 @@ Partial Public Class FComp
         prntDoc.DefaultPageSettings.Landscape = True
         myPrintDialog.Document = prntDoc
         Dim result As DialogResult = myPrintDialog.ShowDialog()
-        If result = result.OK Then
+        If result = DialogResult.OK Then
             prntDoc.Print()
         End If
     End Sub

@@ -39,10 +39,10 @@ Public Class Resizer
                     ctlInf.parentName = ctl.Parent.Name
                     ' Top 50 in a parent 400 high gives 0.125; at height 800 the control goes back
                     ' to Top 100.
-                    ctlInf.topOffsetPercent = Convert.ToDouble(ctl.Top) / Convert.ToDouble(parentHeight)
-                    ctlInf.leftOffsetPercent = Convert.ToDouble(ctl.Left) / Convert.ToDouble(parentWidth)
-                    ctlInf.heightPercent = Convert.ToDouble(ctl.Height) / Convert.ToDouble(parentHeight)
-                    ctlInf.widthPercent = Convert.ToDouble(ctl.Width) / Convert.ToDouble(parentWidth)
+                    ctlInf.topOffsetPercent = ctl.Top / parentHeight
+                    ctlInf.leftOffsetPercent = ctl.Left / parentWidth
+                    ctlInf.heightPercent = ctl.Height / parentHeight
+                    ctlInf.widthPercent = ctl.Width / parentWidth
                     ctlInf.originalFontSize = ctl.Font.Size
                     ctlInf.originalHeight = ctl.Height
                     ctlInf.originalWidth = ctl.Width
