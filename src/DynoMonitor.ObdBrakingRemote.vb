@@ -50,9 +50,9 @@ Partial Public Class DynoMonitor
     For Each sp In My.Computer.Ports.SerialPortNames
      serports = serports & sp & ", "
     Next
-    Dim query As New ManagementObjectSearcher("root\cimv2", _
+    Dim searcher As New ManagementObjectSearcher("root\cimv2", _
   "SELECT * FROM Win32_PnPEntity WHERE ConfigManagerErrorCode = 0")
-    For Each device As ManagementObject In query.Get()
+    For Each device As ManagementObject In searcher.Get()
      tempstr = device("Name")
      If tempstr.Contains("COM") AndAlso tempstr.Contains("USB Serial Port") Then
       Dim regex As New Regex("COM(\d+)")

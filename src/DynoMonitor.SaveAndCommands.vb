@@ -13,10 +13,10 @@ Partial Public Class DynoMonitor
 
         If System.IO.File.Exists(CalFile) Then   'back up old file
 
-            Dim fname, fpath As String
+            Dim fpath As String
             Dim fa As New IO.FileInfo(CalFile)
-            fpath = fa.DirectoryName : fname = fa.Name
-            tempstr = fname
+            fpath = fa.DirectoryName
+            tempstr = fa.Name
             If InStr(tempstr, ".") <> 0 Then
                 ' The backup name keeps the text before the first dot and adds BAK.CSV, e.g.
                 ' "Dyno.csv" becomes "DynoBAK.CSV".

@@ -447,8 +447,7 @@ Partial Public Class DynoMonitor
         If IO.File.Exists(SaveFile) Then
             Dim fi As New IO.FileInfo(SaveFile)
             Dim IFilePath As String = fi.DirectoryName
-            Dim IFileName As String = fi.Name
-            tempstr = IFileName
+            tempstr = fi.Name
             If InStr(tempstr, ".") Then
                 ' Example: "LOG7.csv" becomes "LOG7BAK.CSV", cut at the first dot of the file
                 ' name.
